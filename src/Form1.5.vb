@@ -91,6 +91,10 @@ Partial Public Class Form1
         Return byteResult
 
     End Function
+    Public Enum CryptoAction
+        actionEncrypt = 1
+        actionDecrypt = 2
+    End Enum
     Private Sub EncryptOrDecryptFile(ByVal sInputFile As String, _
        ByVal sOutputFile As String, _
        ByVal byteDESKey() As Byte, _
@@ -163,15 +167,16 @@ Partial Public Class Form1
         Dim iPage6 = TabControl1.TabPages.IndexOf(tp6)
         Dim iPage7 = TabControl1.TabPages.IndexOf(tp7)
 
-        'Swap all the pages by assigning each one its new location.
+        'Swap all the pages by assigning each one its new location. Mono's TabPages setter drops a
+        'page that is assigned to the place it already holds, so such a page is left where it is.
 
-        TabControl1.TabPages(iPage1) = tp1
-        TabControl1.TabPages(iPage2) = tp2
-        TabControl1.TabPages(iPage3) = tp3
-        TabControl1.TabPages(iPage4) = tp4
-        TabControl1.TabPages(iPage5) = tp5
-        TabControl1.TabPages(iPage6) = tp6
-        TabControl1.TabPages(iPage7) = tp7
+        If TabControl1.TabPages(iPage1) IsNot tp1 Then TabControl1.TabPages(iPage1) = tp1
+        If TabControl1.TabPages(iPage2) IsNot tp2 Then TabControl1.TabPages(iPage2) = tp2
+        If TabControl1.TabPages(iPage3) IsNot tp3 Then TabControl1.TabPages(iPage3) = tp3
+        If TabControl1.TabPages(iPage4) IsNot tp4 Then TabControl1.TabPages(iPage4) = tp4
+        If TabControl1.TabPages(iPage5) IsNot tp5 Then TabControl1.TabPages(iPage5) = tp5
+        If TabControl1.TabPages(iPage6) IsNot tp6 Then TabControl1.TabPages(iPage6) = tp6
+        If TabControl1.TabPages(iPage7) IsNot tp7 Then TabControl1.TabPages(iPage7) = tp7
 
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -300,8 +305,8 @@ Partial Public Class Form1
 
                 Astro_Numerology = path & "\media/Astrological/Numerology.rtf"
                 ' The same eight bytes are used as both the DES key and the IV.
-                TwoFish = GetKeyByteArray("tazani85")
-                ThreeFish = GetKeyByteArray("tazani85")
+                TwoFish = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
+                ThreeFish = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
                 ' The decrypted text goes to a temporary file, which is loaded and then deleted
                 ' straight away.
                 EncryptOrDecryptFile(Astro_Numerology, path & "\media/txtLink1.RTF", _

@@ -117,12 +117,6 @@ Partial Public Class Form1
     Private TAakrda As Long
     Private pichold As String
     ''' <summary>
-    ''' Passing -1 as both min and max asks Windows to trim the process working set. It does not
-    ''' free managed memory.
-    ''' </summary>
-    Private Declare Auto Function SetProcessWorkingSetSize Lib "Kernel32.dll" (ByVal procHandle As IntPtr, _
-    ByVal min As Integer, ByVal max As Integer) As Boolean
-    ''' <summary>
     ''' Copies a pixel rectangle from one device context to another; the dwRop code picks how source
     ''' and destination pixels combine.
     ''' </summary>

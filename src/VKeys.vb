@@ -1,0 +1,6 @@
+''' <summary>
+''' Windows virtual-key codes handed to GetKeyState.
+''' </summary>
+Public Enum VKeys
+    VK_CAPSLOCK = &H14
+End Enum
