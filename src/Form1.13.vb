@@ -13,6 +13,19 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
     ''' <summary>
+    ''' The same highlight for the first five thumbnails: the one under the mouse and its label are
+    ''' marked, the other five are reset.
+    ''' </summary>
+    Private Sub pic1Page_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic1Page.MouseEnter, pic2Page.MouseEnter, pic3Page.MouseEnter, pic4Page.MouseEnter, pic5Page.MouseEnter
+        Dim Pages() As PictureBox = {pic1Page, pic2Page, pic3Page, pic4Page, pic5Page, pic6Page}
+        Dim Clips() As Label = {lblclip1, lblclip2, lblclip3, lblclip4, lblclip5, lblclip6}
+        For i = 0 To 5
+            Pages(i).BackColor = IIf(Pages(i) Is sender, Color.LightGray, Color.White)
+            Pages(i).BorderStyle = IIf(Pages(i) Is sender, BorderStyle.FixedSingle, BorderStyle.None)
+            Clips(i).ForeColor = IIf(Pages(i) Is sender, Color.Red, Color.Black)
+        Next
+    End Sub
+    ''' <summary>
     ''' Highlights the sixth page thumbnail and its label and resets the other five, so only one
     ''' page looks selected at a time.
     ''' </summary>
@@ -127,7 +140,9 @@ Partial Public Class Form1
                 e.Cancel = True
                 Exit Sub
             Else
-                ' Yes ends the whole application, not just this form.
+                ' Yes ends the whole application, not just this form. Mono's Application.Exit closes
+                ' this form again; with CloseDAta at 2 that close goes ahead without a new prompt.
+                CloseDAta = 2
                 Application.Exit()
             End If
         End If
@@ -294,7 +309,7 @@ Partial Public Class Form1
     ''' ckCustom44, and so on). Focus comes last because it fires TabControl1_GotFocus, which saves
     ''' the layout.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click, btnResize.Click
             txtLink.Show()
             TabControl1.Size = New System.Drawing.Size(824, 568)
             Cusfrm.ChSave4.CheckState = ChSave.CheckState
@@ -405,13 +420,25 @@ Partial Public Class Form1
     Private Sub txtboxChild_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtZodiac.Leave, txtLink.Leave
         sys.Hide()
     End Sub
-    Private Sub lblYourRalvaren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblYourRalvaren.Click
+    Private Sub lblYourRalvaren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblYourRalvaren.Click, lbl2.Click
         TopMost = False
         btnAllNumbers2.PerformClick()
     End Sub
-    Private Sub lblFromBirth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblFromBirth.Click
+    Private Sub lblFromBirth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblFromBirth.Click, lbl1.Click
         TopMost = False
         btnAllNumbers.PerformClick()
+    End Sub
+    Private Sub lbl3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl3.Click
+        TopMost = False
+        btnAllNumbers3.PerformClick()
+    End Sub
+    Private Sub lbl4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl4.Click
+        TopMost = False
+        btnAllNumbers4.PerformClick()
+    End Sub
+    Private Sub lbl5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl5.Click
+        TopMost = False
+        btnAllNumbers5.PerformClick()
     End Sub
     Private Sub picStart_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picStart.MouseUp
         cboMonths.DroppedDown = True

@@ -651,6 +651,18 @@ Partial Public Class Form1
     Private Sub txtScutDate_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScutDate.MouseEnter
         txtScutDate.ContextMenu = New ContextMenu ' Shows a blank context menu
     End Sub
+    ''' <summary>
+    ''' Leaving a name box takes down the balloon tip that F1 opened.
+    ''' </summary>
+    Private Sub txtName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.Leave, txtName.LostFocus, txtMI.Leave, txtMI.LostFocus, txtLastName.Leave, txtLastName.LostFocus
+        TT1.Destroy()
+    End Sub
+    Private Sub txtLastName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLastName.KeyDown
+        ' Enter moves on to the OK button, which trims the last name as it gets focus.
+        If e.KeyCode = Keys.Enter Then
+            Me.btnCkName.Focus()
+        End If
+    End Sub
     Private Sub txtMI_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMI.KeyDown
 
 
@@ -705,7 +717,7 @@ Partial Public Class Form1
 
 #End Region
 
-    Private Sub cboMonths_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMonths.GotFocus
+    Private Sub cboMonths_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMonths.GotFocus, txtName.GotFocus, txtMI.GotFocus, txtLastName.GotFocus
         Me.TopMost = False
     End Sub
 
@@ -862,6 +874,26 @@ Partial Public Class Form1
 
     Private Sub pic6Page_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic6Page.Click
         Call MessageBox.Show("This tutorial is not include with Trial Version.", "Video Tutorial", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+    End Sub
+
+    ''' <summary>
+    ''' The first and third tutorials come with the trial: they open the training video.
+    ''' </summary>
+    Private Sub pic1Page_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic1Page.Click, pic3Page.Click
+        Dim TVideo As TrainingVideo = New TrainingVideo
+        CTV.From1 = Me
+        TVideo.Owner = Me
+        TVideo.Show()
+    End Sub
+
+    ''' <summary>
+    ''' PersonalMsg keeps the trial notice to the first visit of the Personal Year tab.
+    ''' </summary>
+    Private Sub Personal_Year_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Personal_Year.Enter
+        If PersonalMsg = 1 Then
+            Msg = MessageBox.Show("The trial version does not include the Personal Year section. ")
+            PersonalMsg = 0
+        End If
     End Sub
 
     Private Sub pic2Page_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic2Page.Click

@@ -335,12 +335,6 @@ Partial Public Class Form1
         Me.About_Ralvaren.Controls.Add(Me.btnHowTo)
         Me.About_Ralvaren.Controls.Add(Me.btnAboutUs)
         Me.About_Ralvaren.Controls.Add(Me.PictureBox2)
-        Me.About_Ralvaren.Controls.Add(Me.lblGrammer)
-        Me.About_Ralvaren.Controls.Add(Me.btngrammerHelp)
-        Me.About_Ralvaren.Controls.Add(Me.btnAddHelp3)
-        Me.About_Ralvaren.Controls.Add(Me.lblLoading)
-        Me.About_Ralvaren.Controls.Add(Me.SmoothProgressBar1)
-        Me.About_Ralvaren.Controls.Add(Me.ProgressBar2)
         Me.About_Ralvaren.Controls.Add(Me.lblvideo)
         Me.About_Ralvaren.Controls.Add(Me.pic1Page)
         Me.About_Ralvaren.Controls.Add(Me.pic2Page)
@@ -906,45 +900,45 @@ Partial Public Class Form1
         '
         'lblGrammer
         '
-        Me.lblGrammer.Location = New System.Drawing.Point(8, 420)
+        Me.lblGrammer.Location = New System.Drawing.Point(8, 574)
         Me.lblGrammer.Name = "lblGrammer"
-        Me.lblGrammer.Size = New System.Drawing.Size(70, 20)
+        Me.lblGrammer.Size = New System.Drawing.Size(70, 18)
         Me.lblGrammer.Text = "Dictionary:"
         Me.lblGrammer.Cursor = System.Windows.Forms.Cursors.Hand
         '
         'btngrammerHelp
         '
-        Me.btngrammerHelp.Location = New System.Drawing.Point(80, 416)
+        Me.btngrammerHelp.Location = New System.Drawing.Point(80, 570)
         Me.btngrammerHelp.Name = "btngrammerHelp"
         Me.btngrammerHelp.Size = New System.Drawing.Size(48, 24)
         Me.btngrammerHelp.Text = "OFF"
         '
         'btnAddHelp3
         '
-        Me.btnAddHelp3.Location = New System.Drawing.Point(132, 416)
+        Me.btnAddHelp3.Location = New System.Drawing.Point(132, 570)
         Me.btnAddHelp3.Name = "btnAddHelp3"
         Me.btnAddHelp3.Size = New System.Drawing.Size(24, 24)
         Me.btnAddHelp3.Text = "?"
         '
         'lblLoading
         '
-        Me.lblLoading.Location = New System.Drawing.Point(8, 448)
+        Me.lblLoading.Location = New System.Drawing.Point(168, 574)
         Me.lblLoading.Name = "lblLoading"
         Me.lblLoading.Size = New System.Drawing.Size(200, 18)
         Me.lblLoading.Visible = False
         '
         'SmoothProgressBar1
         '
-        Me.SmoothProgressBar1.Location = New System.Drawing.Point(8, 468)
+        Me.SmoothProgressBar1.Location = New System.Drawing.Point(376, 570)
         Me.SmoothProgressBar1.Name = "SmoothProgressBar1"
-        Me.SmoothProgressBar1.Size = New System.Drawing.Size(200, 12)
+        Me.SmoothProgressBar1.Size = New System.Drawing.Size(200, 10)
         Me.SmoothProgressBar1.Visible = False
         '
         'ProgressBar2
         '
-        Me.ProgressBar2.Location = New System.Drawing.Point(8, 484)
+        Me.ProgressBar2.Location = New System.Drawing.Point(376, 582)
         Me.ProgressBar2.Name = "ProgressBar2"
-        Me.ProgressBar2.Size = New System.Drawing.Size(200, 12)
+        Me.ProgressBar2.Size = New System.Drawing.Size(200, 10)
         Me.ProgressBar2.Visible = False
         '
         'lblvideo
@@ -1179,7 +1173,7 @@ Partial Public Class Form1
         '
         'StatusBar1
         '
-        Me.StatusBar1.Location = New System.Drawing.Point(0, 568)
+        Me.StatusBar1.Location = New System.Drawing.Point(0, 594)
         Me.StatusBar1.Name = "StatusBar1"
         Me.StatusBar1.Size = New System.Drawing.Size(824, 22)
         '
@@ -1298,8 +1292,14 @@ Partial Public Class Form1
         'Form1
         '
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(824, 590)
+        Me.ClientSize = New System.Drawing.Size(824, 616)
         Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.lblGrammer)
+        Me.Controls.Add(Me.btngrammerHelp)
+        Me.Controls.Add(Me.btnAddHelp3)
+        Me.Controls.Add(Me.lblLoading)
+        Me.Controls.Add(Me.SmoothProgressBar1)
+        Me.Controls.Add(Me.ProgressBar2)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.StatusBar1)
         Me.Controls.Add(Me.TextBox50)

@@ -33,6 +33,9 @@ Partial Public Class Form1
         If mousecursor = True Then
             Me.Cursor = Cursors.WaitCursor
         End If
+        ' Created here, not with the other controls: under Mono every OleDbConnection constructor
+        ' throws, and the main window must still open.
+        If connUsers Is Nothing Then connUsers = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & path & "\media\Dict.mdb")
         connUsers.Open()
         Dim cmd As New OleDbCommand("SELECT * FROM Dict WHERE Word=? ", connUsers)
         cmd.Parameters.Add(New OleDbParameter("Word", Meaning))

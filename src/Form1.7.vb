@@ -296,7 +296,7 @@ Partial Public Class Form1
         Me.lblYourRalvaren.Refresh()
     End Sub
 
-    Private Sub txtLastName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLastName.TextChanged
+    Private Sub txtLastName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLastName.TextChanged, txtMI.TextChanged
         ' This matches the year handler, so the field is cleared after any input change.
         myDisableAllNavKeys = False
         Me.Buttonsize.Visible = False

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' a star sign from the month and day and shows it. No state carries between clicks except
     ''' whatever the sign blocks last wrote.
     ''' </summary>
-    Private Sub txtLastName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLastName.Click
+    Private Sub txtLastName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLastName.Click, txtName.Click
         ' Hides the start picture and the number buttons so the earlier screen doesn't overlap the
         ' sign picture shown below.
         picStart.Visible = False

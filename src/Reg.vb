@@ -147,6 +147,8 @@ Public Class Reg
     End Sub
 
     Private Sub Reg_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Mono's Application.Exit closes this window again, so the handler steps aside before it.
+        RemoveHandler MyBase.Closing, AddressOf Reg_Closing
         Application.Exit()
     End Sub
 
