@@ -2,8 +2,9 @@ Imports System.Security.Cryptography
 
 ''' <summary>
 ''' MediaPack readings.txt outdir: writes every "== file | key | IV" entry of the readings file as a
-''' small RTF document under outdir, DES-encrypted the way Form1.EncryptOrDecryptFile reads it back
-''' (key and IV made from the first eight characters, as GetKeyByteArray does).
+''' small RTF document under outdir, whose paragraphs are the entry's lines, DES-encrypted the way
+''' Form1.EncryptOrDecryptFile reads it back (key and IV made from the first eight characters, as
+''' GetKeyByteArray does).
 ''' </summary>
 Module MediaPack
 
@@ -14,8 +15,7 @@ Module MediaPack
     Sub Write(ByVal OutDir As String, ByVal Header As String, ByVal Lines As List(Of String))
         Dim Parts() As String = Header.Split("|"c)
         Dim Target As String = Path.Combine(OutDir, Parts(0).Trim())
-        Dim Rtf As String = "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\f0\fs22 {\b " & Lines(0) & "}\par " & _
-            String.Join("\par ", Lines.GetRange(1, Lines.Count - 1).ToArray()) & "\par }"
+        Dim Rtf As String = "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\f0\fs22 " & String.Join("\par ", Lines.ToArray()) & "}"
         Directory.CreateDirectory(Path.GetDirectoryName(Target))
         Using Des As New DESCryptoServiceProvider, Output As New FileStream(Target, FileMode.Create), _
               Crypto As New CryptoStream(Output, Des.CreateEncryptor(KeyBytes(Parts(1).Trim()), KeyBytes(Parts(2).Trim())), CryptoStreamMode.Write)
