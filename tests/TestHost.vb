@@ -75,6 +75,7 @@ Friend Class TestHost
         File.Delete(StartupPath & "\Custom")
         Dim Main As New Form1
         Main.Show()
+        Main.Activate()
         Pump()
         Return Main
     End Function
@@ -105,8 +106,24 @@ Friend Class TestHost
         End Try
     End Sub
 
-    ''' <summary>Clicks a control that is not a button, through its Click event.</summary>
+    ''' <summary>Raises an event of a control, such as "OnClick" or "OnMouseEnter", as the control would.</summary>
+    Public Shared Sub Fire(ByVal Target As Control, ByVal OnEvent As String, Optional ByVal Args As EventArgs = Nothing)
+        Dim Method As MethodInfo = Target.GetType().GetMethod(OnEvent, BindingFlags.Instance Or BindingFlags.NonPublic)
+        Method.Invoke(Target, {If(Args, EventArgs.Empty)})
+    End Sub
+
     Public Shared Sub Click(ByVal Target As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, {EventArgs.Empty})
+        Fire(Target, "OnClick")
+    End Sub
+
+    ''' <summary>Presses the button of a window that carries the given text.</summary>
+    Public Shared Sub Press(ByVal Window As Control, ByVal Text As String)
+        For Each Child As Control In Window.Controls
+            If TypeOf Child Is Button AndAlso Child.Text.Replace("&", "") = Text Then
+                CType(Child, Button).PerformClick()
+                Exit Sub
+            End If
+            Press(Child, Text)
+        Next
     End Sub
 End Class
