@@ -108,7 +108,7 @@ Friend Class TestHost
 
     ''' <summary>Raises an event of a control, such as "OnClick" or "OnMouseEnter", as the control would.</summary>
     Public Shared Sub Fire(ByVal Target As Control, ByVal OnEvent As String, Optional ByVal Args As EventArgs = Nothing)
-        Dim Method As MethodInfo = Target.GetType().GetMethod(OnEvent, BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim Method As MethodInfo = Target.GetType().GetMethod(OnEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing)
         Method.Invoke(Target, {If(Args, EventArgs.Empty)})
     End Sub
 
