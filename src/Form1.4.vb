@@ -509,30 +509,30 @@ Partial Public Class Form1
         '
         Me.lblBirthAakadra.Location = New System.Drawing.Point(136, 92)
         Me.lblBirthAakadra.Name = "lblBirthAakadra"
-        Me.lblBirthAakadra.Size = New System.Drawing.Size(200, 20)
+        Me.lblBirthAakadra.Size = New System.Drawing.Size(290, 20)
         Me.lblBirthAakadra.Text = "The Ralvaren From Birth Is > >>"
         Me.lblBirthAakadra.Visible = False
         '
         'lblFromBirth
         '
-        Me.lblFromBirth.Location = New System.Drawing.Point(336, 72)
+        Me.lblFromBirth.Location = New System.Drawing.Point(426, 72)
         Me.lblFromBirth.Name = "lblFromBirth"
-        Me.lblFromBirth.Size = New System.Drawing.Size(80, 56)
+        Me.lblFromBirth.Size = New System.Drawing.Size(72, 56)
         Me.lblFromBirth.Font = New System.Drawing.Font("Arial", 32.0!, System.Drawing.FontStyle.Bold)
         Me.lblFromBirth.ForeColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.lblFromBirth.Cursor = System.Windows.Forms.Cursors.Hand
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(424, 92)
+        Me.Label3.Location = New System.Drawing.Point(500, 92)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(220, 20)
+        Me.Label3.Size = New System.Drawing.Size(226, 20)
         Me.Label3.Text = "The Name Ralvaren Is > >>"
         Me.Label3.Visible = False
         '
         'lblYourRalvaren
         '
-        Me.lblYourRalvaren.Location = New System.Drawing.Point(644, 72)
+        Me.lblYourRalvaren.Location = New System.Drawing.Point(726, 72)
         Me.lblYourRalvaren.Name = "lblYourRalvaren"
         Me.lblYourRalvaren.Size = New System.Drawing.Size(80, 56)
         Me.lblYourRalvaren.Font = New System.Drawing.Font("Arial", 32.0!, System.Drawing.FontStyle.Bold)
@@ -805,95 +805,95 @@ Partial Public Class Form1
         '
         Me.btnWhatRalvaren.Location = New System.Drawing.Point(8, 8)
         Me.btnWhatRalvaren.Name = "btnWhatRalvaren"
-        Me.btnWhatRalvaren.Size = New System.Drawing.Size(200, 34)
+        Me.btnWhatRalvaren.Size = New System.Drawing.Size(200, 44)
         Me.btnWhatRalvaren.Text = "What Is Ralvaren       <"
         Me.btnWhatRalvaren.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnWhatRalvaren.BackColor = System.Drawing.Color.White
         '
         'btnWhatAstrolo
         '
-        Me.btnWhatAstrolo.Location = New System.Drawing.Point(8, 44)
+        Me.btnWhatAstrolo.Location = New System.Drawing.Point(8, 54)
         Me.btnWhatAstrolo.Name = "btnWhatAstrolo"
-        Me.btnWhatAstrolo.Size = New System.Drawing.Size(200, 34)
+        Me.btnWhatAstrolo.Size = New System.Drawing.Size(200, 44)
         Me.btnWhatAstrolo.Text = "What Is Astrology      <"
         Me.btnWhatAstrolo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnWhatAstrolo.BackColor = System.Drawing.Color.White
         '
         'btnHistory
         '
-        Me.btnHistory.Location = New System.Drawing.Point(8, 80)
+        Me.btnHistory.Location = New System.Drawing.Point(8, 100)
         Me.btnHistory.Name = "btnHistory"
-        Me.btnHistory.Size = New System.Drawing.Size(200, 34)
+        Me.btnHistory.Size = New System.Drawing.Size(200, 44)
         Me.btnHistory.Text = "Ralvaren’s History      <"
         Me.btnHistory.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnHistory.BackColor = System.Drawing.Color.White
         '
         'btnQuran
         '
-        Me.btnQuran.Location = New System.Drawing.Point(8, 116)
+        Me.btnQuran.Location = New System.Drawing.Point(8, 146)
         Me.btnQuran.Name = "btnQuran"
-        Me.btnQuran.Size = New System.Drawing.Size(200, 34)
+        Me.btnQuran.Size = New System.Drawing.Size(200, 44)
         Me.btnQuran.Text = "Numerology In The Quran                          <"
         Me.btnQuran.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnQuran.BackColor = System.Drawing.Color.White
         '
         'btnBible
         '
-        Me.btnBible.Location = New System.Drawing.Point(8, 152)
+        Me.btnBible.Location = New System.Drawing.Point(8, 192)
         Me.btnBible.Name = "btnBible"
-        Me.btnBible.Size = New System.Drawing.Size(200, 34)
+        Me.btnBible.Size = New System.Drawing.Size(200, 44)
         Me.btnBible.Text = "Numerology In The Bible                            <"
         Me.btnBible.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnBible.BackColor = System.Drawing.Color.White
         '
         'bthTorah
         '
-        Me.bthTorah.Location = New System.Drawing.Point(8, 188)
+        Me.bthTorah.Location = New System.Drawing.Point(8, 238)
         Me.bthTorah.Name = "bthTorah"
-        Me.bthTorah.Size = New System.Drawing.Size(200, 34)
+        Me.bthTorah.Size = New System.Drawing.Size(200, 44)
         Me.bthTorah.Text = "Numerology In The Torah                           <"
         Me.bthTorah.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.bthTorah.BackColor = System.Drawing.Color.White
         '
         'btnGita
         '
-        Me.btnGita.Location = New System.Drawing.Point(8, 224)
+        Me.btnGita.Location = New System.Drawing.Point(8, 284)
         Me.btnGita.Name = "btnGita"
-        Me.btnGita.Size = New System.Drawing.Size(200, 34)
+        Me.btnGita.Size = New System.Drawing.Size(200, 44)
         Me.btnGita.Text = "Numerology In The       Hinduism                    <"
         Me.btnGita.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnGita.BackColor = System.Drawing.Color.White
         '
         'btnWhyWork
         '
-        Me.btnWhyWork.Location = New System.Drawing.Point(8, 260)
+        Me.btnWhyWork.Location = New System.Drawing.Point(8, 330)
         Me.btnWhyWork.Name = "btnWhyWork"
-        Me.btnWhyWork.Size = New System.Drawing.Size(200, 34)
+        Me.btnWhyWork.Size = New System.Drawing.Size(200, 44)
         Me.btnWhyWork.Text = "Why This Works        <"
         Me.btnWhyWork.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnWhyWork.BackColor = System.Drawing.Color.White
         '
         'btnHowTo
         '
-        Me.btnHowTo.Location = New System.Drawing.Point(8, 296)
+        Me.btnHowTo.Location = New System.Drawing.Point(8, 376)
         Me.btnHowTo.Name = "btnHowTo"
-        Me.btnHowTo.Size = New System.Drawing.Size(200, 34)
+        Me.btnHowTo.Size = New System.Drawing.Size(200, 44)
         Me.btnHowTo.Text = "How To"
         Me.btnHowTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnHowTo.BackColor = System.Drawing.Color.White
         '
         'btnAboutUs
         '
-        Me.btnAboutUs.Location = New System.Drawing.Point(8, 332)
+        Me.btnAboutUs.Location = New System.Drawing.Point(8, 422)
         Me.btnAboutUs.Name = "btnAboutUs"
-        Me.btnAboutUs.Size = New System.Drawing.Size(200, 34)
+        Me.btnAboutUs.Size = New System.Drawing.Size(200, 44)
         Me.btnAboutUs.Text = "About Us"
         Me.btnAboutUs.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnAboutUs.BackColor = System.Drawing.Color.White
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(8, 376)
+        Me.PictureBox2.Location = New System.Drawing.Point(8, 474)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(32, 32)
         Me.PictureBox2.Cursor = System.Windows.Forms.Cursors.Hand
