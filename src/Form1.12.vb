@@ -294,130 +294,31 @@ Partial Public Class Form1
         lblvideo.Visible = False
     End Sub
 
-    'This code will apply styles to the Quran,Bible, Torah, Gita, "How To", "About Us",
+    'This code will apply styles to "Why This Works" and "About Us",
     'and change settings for all the other buttons on the left
-    Private Sub btnAboutUs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAboutUs.Click
+    Private Sub btnWhyWork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWhyWork.Click, btnAboutUs.Click
         txtLink.Show()
         txtLink.Clear()
-        ' Same steps as the History handler, with AboutUs.rtf and the temporary file txtLink8.RTF.
-        Dim FirstFile As String = path + "\media/Proof/AboutUs.rtf"
+        ' Same steps as the History handler, with WhyThisWorks.rtf or AboutUs.rtf and a temporary
+        ' file of the same name.
+        Dim Article As String = IIf(sender Is btnWhyWork, "WhyThisWorks", "AboutUs")
         Dim Key() As Byte = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
         Dim IV() As Byte = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
-        EncryptOrDecryptFile(FirstFile, path + "\media/txtLink8.RTF", Key, IV, CryptoAction.actionDecrypt)
-        txtLink.LoadFile(path + "\media/txtLink8.RTF")
-        File.Delete(path + "\media/txtLink8.RTF")
+        EncryptOrDecryptFile(path + "\media/Proof/" + Article + ".rtf", path + "\media/" + Article + ".RTF", Key, IV, CryptoAction.actionDecrypt)
+        txtLink.LoadFile(path + "\media/" + Article + ".RTF")
+        File.Delete(path + "\media/" + Article + ".RTF")
         SoundNIMClickMute()
-        btnAboutUs.ForeColor = Color.FromArgb(255, 128, 0)
-        btnAboutUs.BackColor = Color.LightGray
-        btnWhyWork.ForeColor = Color.Black
-        btnWhyWork.BackColor = Color.White
-        btnHistory.ForeColor = Color.Black
-        btnHistory.BackColor = Color.White
-        btnQuran.ForeColor = Color.Black
-        btnQuran.BackColor = Color.White
-        btnBible.ForeColor = Color.Black
-        btnBible.BackColor = Color.White
-        bthTorah.ForeColor = Color.Black
-        bthTorah.BackColor = Color.White
-        btnGita.ForeColor = Color.Black
-        btnGita.BackColor = Color.White
-        btnWhatRalvaren.ForeColor = Color.Black
-        btnWhatRalvaren.BackColor = Color.White
-        btnWhatAstrolo.ForeColor = Color.Black
-        btnWhatAstrolo.BackColor = Color.White
-        ' About Us takes no ">" marker, so every marked article is flipped back.
-        If btnWhatRalvaren.Text = "What Is Ralvaren       >" Then
-            btnWhatRalvaren.Text = "What Is Ralvaren       <"
-        ElseIf btnWhatAstrolo.Text = "What Is Astrology      >" Then
-            btnWhatAstrolo.Text = "What Is Astrology      <"
-        ElseIf btnHistory.Text = "Ralvaren’s History      >" Then
-            btnHistory.Text = "Ralvaren’s History      <"
-        ElseIf btnQuran.Text = "Numerology In The Quran                          >" Then
-            btnQuran.Text = "Numerology In The Quran                          <"
-        ElseIf btnBible.Text = "Numerology In The Bible                            >" Then
-            btnBible.Text = "Numerology In The Bible                            <"
-        ElseIf bthTorah.Text = "Numerology In The Torah                           >" Then
-            bthTorah.Text = "Numerology In The Torah                           <"
-        ElseIf btnGita.Text = "Numerology In The       Hinduism                    >" Then
-            btnGita.Text = "Numerology In The       Hinduism                    <"
-        ElseIf btnWhyWork.Text = "Why This Works        >" Then
-            btnWhyWork.Text = "Why This Works        <"
-        End If
-        pic1Page.Visible = False
-        pic2Page.Visible = False
-        pic3Page.Visible = False
-        pic4Page.Visible = False
-        pic5Page.Visible = False
-        pic6Page.Visible = False
-        lblclip1.Visible = False
-        lblclip2.Visible = False
-        lblclip3.Visible = False
-        lblclip4.Visible = False
-        lblclip5.Visible = False
-        lblclip6.Visible = False
-        lblvideo.Visible = False
-    End Sub
-
-    'This code will apply styles to the Quran,Bible, Torah, Gita, "How To", "About Us",
-    'and change settings for all the other buttons on the left
-    Private Sub btnWhyWork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWhyWork.Click
-        txtLink.Show()
-        txtLink.Clear()
-        ' Same steps as the History handler, with WhyThisWorks.rtf and the temporary file txtLink9.RTF.
-        Dim FirstFile As String = path + "\media/Proof/WhyThisWorks.rtf"
-        Dim Key() As Byte = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
-        Dim IV() As Byte = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
-        EncryptOrDecryptFile(FirstFile, path + "\media/txtLink9.RTF", Key, IV, CryptoAction.actionDecrypt)
-        txtLink.LoadFile(path + "\media/txtLink9.RTF")
-        File.Delete(path + "\media/txtLink9.RTF")
-        btnWhyWork.Text = "Why This Works        >"
-        SoundNIMClickMute()
-        btnWhyWork.ForeColor = Color.FromArgb(255, 128, 0)
-        btnWhyWork.BackColor = Color.LightGray
-        btnAboutUs.ForeColor = Color.Black
-        btnAboutUs.BackColor = Color.White
-        btnHistory.ForeColor = Color.Black
-        btnHistory.BackColor = Color.White
-        btnQuran.ForeColor = Color.Black
-        btnQuran.BackColor = Color.White
-        btnBible.ForeColor = Color.Black
-        btnBible.BackColor = Color.White
-        bthTorah.ForeColor = Color.Black
-        bthTorah.BackColor = Color.White
-        btnGita.ForeColor = Color.Black
-        btnGita.BackColor = Color.White
-        btnWhatRalvaren.ForeColor = Color.Black
-        btnWhatRalvaren.BackColor = Color.White
-        btnWhatAstrolo.ForeColor = Color.Black
-        btnWhatAstrolo.BackColor = Color.White
-        If btnWhatRalvaren.Text = "What Is Ralvaren       >" Then
-            btnWhatRalvaren.Text = "What Is Ralvaren       <"
-        ElseIf btnWhatAstrolo.Text = "What Is Astrology      >" Then
-            btnWhatAstrolo.Text = "What Is Astrology      <"
-        ElseIf btnHistory.Text = "Ralvaren’s History      >" Then
-            btnHistory.Text = "Ralvaren’s History      <"
-        ElseIf btnQuran.Text = "Numerology In The Quran                          >" Then
-            btnQuran.Text = "Numerology In The Quran                          <"
-        ElseIf btnBible.Text = "Numerology In The Bible                            >" Then
-            btnBible.Text = "Numerology In The Bible                            <"
-        ElseIf bthTorah.Text = "Numerology In The Torah                           >" Then
-            bthTorah.Text = "Numerology In The Torah                           <"
-        ElseIf btnGita.Text = "Numerology In The       Hinduism                    >" Then
-            btnGita.Text = "Numerology In The       Hinduism                    <"
-        End If
-        pic1Page.Visible = False
-        pic2Page.Visible = False
-        pic3Page.Visible = False
-        pic4Page.Visible = False
-        pic5Page.Visible = False
-        pic6Page.Visible = False
-        lblclip1.Visible = False
-        lblclip2.Visible = False
-        lblclip3.Visible = False
-        lblclip4.Visible = False
-        lblclip5.Visible = False
-        lblclip6.Visible = False
-        lblvideo.Visible = False
+        ' The clicked button turns orange on light gray and the others black on white; the article
+        ' marked ">" goes back to "<". About Us takes no marker, Why This Works marks itself.
+        For Each Side As Button In {btnWhatRalvaren, btnWhatAstrolo, btnHistory, btnQuran, btnBible, bthTorah, btnGita, btnWhyWork, btnAboutUs}
+            Side.ForeColor = IIf(Side Is sender, Color.FromArgb(255, 128, 0), Color.Black)
+            Side.BackColor = IIf(Side Is sender, Color.LightGray, Color.White)
+            If Side.Text.EndsWith(">") Then Side.Text = Side.Text.TrimEnd(">"c) + "<"
+        Next
+        If sender Is btnWhyWork Then btnWhyWork.Text = "Why This Works        >"
+        For Each Page As Control In {pic1Page, pic2Page, pic3Page, pic4Page, pic5Page, pic6Page, lblclip1, lblclip2, lblclip3, lblclip4, lblclip5, lblclip6, lblvideo}
+            Page.Visible = False
+        Next
     End Sub
 
     'This code will apply styles to the Quran,Bible, Torah, Gita, "How To", "About Us",
