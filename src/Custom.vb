@@ -1,7 +1,7 @@
 ''' <summary>
-''' The options dialog opened by a double-click on the status bar. Form1 copies ChSave, ckCustom4,
-''' ckCustom2, ckCustom1 and ckCustom5 into the boxes here; OK hands the choices back to the main
-''' window through CTM.From1.
+''' The options dialog opened by a double-click on the status bar. Each time it opens it shows
+''' ChSave, ckCustom4, ckCustom2, ckCustom1 and ckCustom5 of the main window (CTM.From1); OK hands
+''' the choices back there.
 ''' </summary>
 Public Class Custom
     Inherits System.Windows.Forms.Form
@@ -32,14 +32,14 @@ Public Class Custom
         Me.ChSave4.Location = New System.Drawing.Point(16, 16)
         Me.ChSave4.Name = "ChSave4"
         Me.ChSave4.Size = New System.Drawing.Size(320, 24)
-        Me.ChSave4.Text = "Save and open persons"
+        Me.ChSave4.Text = "Show the Save and Open button"
         '
         'ckCustom14
         '
         Me.ckCustom14.Location = New System.Drawing.Point(16, 44)
         Me.ckCustom14.Name = "ckCustom14"
         Me.ckCustom14.Size = New System.Drawing.Size(320, 24)
-        Me.ckCustom14.Text = "Keep the name entries"
+        Me.ckCustom14.Text = "Calculate without questions"
         '
         'ckCustom24
         '
@@ -88,6 +88,14 @@ Public Class Custom
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Custom Options"
         Me.ResumeLayout(False)
+    End Sub
+
+    Private Sub Custom_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ChSave4.CheckState = CTM.From1.ChSave.CheckState
+        ckCustom44.CheckState = CTM.From1.ckCustom4.CheckState
+        ckCustom24.CheckState = CTM.From1.ckCustom2.CheckState
+        ckCustom14.CheckState = CTM.From1.ckCustom1.CheckState
+        ckCustom54.CheckState = CTM.From1.ckCustom5.CheckState
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

@@ -215,7 +215,8 @@ Partial Public Class Form1
                                     "You must order the full version at www.numerology-shop.example", "Trial Expired", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 If Msg = Windows.Forms.DialogResult.OK Then
                     ' Application.Exit does not leave this handler, so the lines after it still
-                    ' run; Exit Sub is what ends the load.
+                    ' run; Exit Sub is what ends the load. Form1 closes without asking.
+                    CloseDAta = 2
                     Application.Exit()
                     If IsConnectionAvailable() Then
                         p = Process.Start("IExplore.exe", "www.numerology-shop.example")
@@ -245,6 +246,10 @@ Partial Public Class Form1
         If TextBox50.Text = "(none)" Or TextBox51.Text = "(none)" Then
             Dim Mg As Reg = New Reg
             Mg.ShowDialog()
+            ' Closing the wizard ends the program, without asking. Form1 closes here, not from the
+            ' wizard's own message loop: under Mono that left the process running.
+            CloseDAta = 2
+            Application.Exit()
         Else
             Dim HideReg As Reg = New Reg
             HideReg.Visible = False

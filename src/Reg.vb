@@ -146,12 +146,6 @@ Public Class Reg
         End If
     End Sub
 
-    Private Sub Reg_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Mono's Application.Exit closes this window again, so the handler steps aside before it.
-        RemoveHandler MyBase.Closing, AddressOf Reg_Closing
-        Application.Exit()
-    End Sub
-
     Private Sub txtInPutReg2_Enter( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInPutReg2.Enter
         txtInPutReg2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))

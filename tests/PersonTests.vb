@@ -68,20 +68,22 @@ Public Class PersonTests
     End Sub
 
     <Fact>
-    Public Sub TheCustomDialogHandsItsChoicesBackToTheMainWindow()
+    Public Sub TheCustomDialogShowsTheOptionsReadAtStartAndHandsItsChoicesBack()
         TestHost.Run(
             Sub(Host)
-                Dim Main As Form1 = TestHost.Start()
+                Dim Main As Form1 = TestHost.Start(Options:="ChSave=1")
+                Dim Shown As Boolean
                 Host.OnDialog = Sub(F)
                                     Dim Options As Custom = F
+                                    Shown = Options.ChSave4.Checked
                                     Options.ckCustom54.Checked = True
-                                    Options.ckCustom44.Checked = True
                                     Options.btnOK.PerformClick()
                                 End Sub
                 TestHost.Fire(Main.StatusBar1, "OnDoubleClick")
+                Assert.True(Shown)
+                Assert.True(Main.ChSave.Checked)
+                Assert.True(Main.Button5.Visible)
                 Assert.True(Main.ckCustom5.Checked)
-                Assert.True(Main.ckCustom4.Checked)
-                Assert.False(Main.ChSave.Checked)
             End Sub)
     End Sub
 

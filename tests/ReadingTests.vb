@@ -10,7 +10,7 @@ Public Class ReadingTests
                 Dim Reading As RichTextBox = Main.txtPhotoCkickFront
                 Assert.True(Reading.Visible)
                 ' Joined as the program joins them: the four readings follow the birth heading.
-                Assert.StartsWith("Your Birth, The Number 11 With Capricorn", Reading.Text)
+                Assert.StartsWith("Your Birth, The Number 11 With Capricorn Born under Capricorn with the birth number 11", Reading.Text)
                 For Each Heading As String In {"Your Maturity, The Number 1", "Your Destiny, The Number 8", "Your Personality, The Number 2", "Your Soul, The Number 6"}
                     Assert.Contains(Heading, Reading.Text)
                 Next

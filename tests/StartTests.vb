@@ -30,21 +30,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub TheSixtiethRunStopsBeforeTheMainWindow()
+    Public Sub TheSixtiethRunEndsTheProgramBeforeTheMainWindow()
         TestHost.Run(
             Sub(Host)
                 Host.Answers.Enqueue(DialogResult.OK)
                 Host.Answers.Enqueue(DialogResult.No)
-                Host.Answers.Enqueue(DialogResult.No)
-                Dim Main As Form1 = TestHost.Start(Runs:=59)
-                Assert.StartsWith("Trial Expired|", Host.Shown(0))
+                Dim Main As Form1 = TestHost.Start(Runs:=59, Looped:=True)
+                Assert.StartsWith("Trial Expired|", Host.Shown.Single())
+                Assert.True(Main.IsDisposed)
                 Assert.Empty(Main.cboMonths.Items)
-                Assert.False(Main.txtLink.Text.Contains("What Is Ralvaren"))
             End Sub)
     End Sub
 
     <Fact>
-    Public Sub WithoutClockTimeTheRegistrationWindowOpensInstead()
+    Public Sub WithoutClockTimeTheRegistrationWindowOpensAndClosingItEndsTheProgram()
         TestHost.Run(
             Sub(Host)
                 Dim Wizard As Reg = Nothing
@@ -55,12 +54,12 @@ Public Class StartTests
                                     Licence = Wizard.lblLic.Text
                                     F.Close()
                                 End Sub
-                Host.Answers.Enqueue(DialogResult.Yes)
-                Dim Main As Form1 = TestHost.Start(Registered:=False)
+                Host.Answers.Enqueue(DialogResult.No)
+                Dim Main As Form1 = TestHost.Start(Registered:=False, Looped:=True)
                 Assert.Matches("^\d{5} - \d{5} - \d{5}$", IdNumber)
                 Assert.Contains(Environment.UserName, Licence)
-                ' Closing the wizard ends the program before the main window is filled.
-                Assert.True(Wizard.IsDisposed)
+                Assert.Empty(Host.Shown)
+                Assert.False(Wizard.Visible)
                 Assert.True(Main.IsDisposed)
                 Assert.Empty(Main.cboMonths.Items)
             End Sub)

@@ -35,8 +35,9 @@ Friend Class TestHost
                 Next
             End Sub)
         UiThread.SetApartmentState(ApartmentState.STA)
+        UiThread.IsBackground = True
         UiThread.Start()
-        UiThread.Join()
+        If Not UiThread.Join(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The window thread is still running.")
         If Failure IsNot Nothing Then Failure.Throw()
     End Sub
 
@@ -64,16 +65,22 @@ Friend Class TestHost
 
     ''' <summary>
     ''' Starts the program as the user would: Form1 shown, its Load run. A registered install has
-    ''' ClockTime in both akty.ini files; the trial counter starts from Runs.
+    ''' ClockTime in both akty.ini files; the trial counter starts from Runs; Options is the Custom
+    ''' file. Looped runs Form1 on its own message loop, as Form1.Main does, and returns when it ends.
     ''' </summary>
-    Public Shared Function Start(Optional ByVal Registered As Boolean = True, Optional ByVal Runs As Integer = 0) As Form1
+    Public Shared Function Start(Optional ByVal Registered As Boolean = True, Optional ByVal Runs As Integer = 0,
+                                 Optional ByVal Options As String = Nothing, Optional ByVal Looped As Boolean = False) As Form1
         Directory.CreateDirectory("c:/windows")
         For Each Ini As String In {StartupPath & "\media\akty.ini", "c:\windows\akty.ini"}
             If Registered Then File.WriteAllText(Ini, "[Settings]" & vbCrLf & "ClockTime=TESTS" & vbCrLf) Else File.Delete(Ini)
         Next
         SaveSetting("Ak30", "Counts", "NumAkTm", CStr(Runs))
-        File.Delete(StartupPath & "\Custom")
+        If Options Is Nothing Then File.Delete(StartupPath & "\Custom") Else File.WriteAllText(StartupPath & "\Custom", Options)
         Dim Main As New Form1
+        If Looped Then
+            Application.Run(Main)
+            Return Main
+        End If
         Main.Show()
         Main.Activate()
         Pump()
