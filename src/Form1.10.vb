@@ -378,7 +378,7 @@ Partial Public Class Form1
 
             ' Filling the form's client rectangle on the label's graphics covers the whole label
             ' in white, since the drawing is limited to the label's area.
-            g.FillRectangle(New SolidBrush(Color.White), Me.ClientRectangle) 'new style
+            g.FillRectangle(Brushes.White, Me.ClientRectangle) 'new style
             Dim b1 As SolidBrush = New SolidBrush(Color.FromArgb(224, 224, 224))
             Dim fnt As Font = New Font("Comic Sans MS", 12, FontStyle.Bold)
             g.DrawString("FOR DETAILS" + ControlChars.CrLf + "CLICK ON A" + ControlChars.CrLf + "NUMBER", fnt, b1, 1, 30)
@@ -387,6 +387,7 @@ Partial Public Class Form1
             ' The graphics object is released here because it was obtained outside a Paint event.
             g.Dispose()
             b1.Dispose()
+            fnt.Dispose()
 
             lblClickPicture.Visible = True
             lblClickPic.Visible = True
@@ -505,7 +506,7 @@ Partial Public Class Form1
 
 
             If lblFromBirth.Text = "1" Then
-                If lblYourRalvaren.Text > "1" Then
+                If lblYourRalvaren.Text <> "1" Then
                     lblFullResult.Text = "                   Your name Ralvaren does not match with your birth Ralvaren. You might have to work harder to succeed in life. Use your birth" & _
                         " Ralvaren which is ( " & lblFromBirth.Text & " )" & " for" & " setting new business names, any travel or investments, job suitability and matching (date wise) for any significant events" & _
                         " or occasions." & " Although if you are married then your birth Ralvaren which is ( " & lblFromBirth.Text & " ) may not have the strength necessary to support the" & _
@@ -679,8 +680,10 @@ Partial Public Class Form1
             End If
 
             ' Image.FromFile keeps AllFive.jpg open until the image is disposed, so the file
-            ' cannot be replaced while it is displayed.
+            ' cannot be replaced while it is displayed. The picture it replaces is disposed.
+            Dim OldPicture As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(path & "\media/AllFive.jpg")
+            If Not OldPicture Is Nothing Then OldPicture.Dispose()
 
             ' Combo indexes start at 0, so month index 0 is January and day index 0 is day 1. The
             ' year is the index plus BASEYEAR. An impossible date such as February 30, or a combo
@@ -887,10 +890,9 @@ Partial Public Class Form1
             System.IO.File.Delete(path & "\media/Destiny/20.RTF")
 
             Dim ness As Integer
-            ' Both operands are strings, so + joins them rather than adding, and the joined text
-            ' is then read as an Integer. Birth 5 and name 7 give "57", then 57. Birth 11 and name
-            ' 4 give "114".
-            ness = lblFromBirth.Text + lblYourRalvaren.Text
+            ' The maturity number adds the birth and name numbers: birth 5 and name 7 give 12,
+            ' birth 11 and name 4 give 15.
+            ness = CInt(lblFromBirth.Text) + CInt(lblYourRalvaren.Text)
 
             Dim nuni As String
             nuni = CStr(ness)
@@ -898,9 +900,9 @@ Partial Public Class Form1
             Dim ck3ncd As MatchCollection
             Dim nsck3 As Decimal
             Dim Knows5 As Long
-            ' Sums the digits of nuni into d. For "57" that is 5 + 7 = 12, which equals the birth
-            ' and name numbers added together. A digit 0 adds nothing. d is reused here and is
-            ' reset by this assignment, so the name's S to Z total no longer applies.
+            ' Sums the digits of nuni into d. For "12" that is 1 + 2 = 3. A digit 0 adds nothing.
+            ' d is reused here and is reset by this assignment, so the name's S to Z total no
+            ' longer applies.
             ck3ncd = Regex.Matches(nuni, "1")
             ck3ncd = Regex.Matches(nuni, "1", RegexOptions.IgnoreCase)
             nsck3 = ck3ncd.Count()
@@ -968,15 +970,14 @@ Partial Public Class Form1
             ck3ncd = Regex.Matches(nuni, "33", RegexOptions.IgnoreCase)
             nsck3 = ck3ncd.Count()
 
-            ' d is a whole-number digit sum, for example 12 for "57".
+            ' d is a whole-number digit sum, for example 3 for "12".
             Knows5 = Convert.ToInt64(d)
             lbl5.Text = ""
             btnAllNumbers5.Text = ""
             Dim sandy As Integer
             sandy = ST.Num2String(Knows5)
-            ' The pairs listed after 11 are the joined single-digit numbers whose digits add to
-            ' 11: 2 and 9, 3 and 8, and so on up to 9 and 2. nuni is a String, so each test
-            ' converts it to a number before comparing.
+            ' The totals listed after 11 are the ones whose digits add to 11: 29, 38, and so on up
+            ' to 92. nuni is a String, so each test converts it to a number before comparing.
             If nuni = 11 Or nuni = 29 Or nuni = 38 Or nuni = 47 Or nuni = 56 Or nuni = 65 Or nuni = 74 Or nuni = 83 Or nuni = 92 Then
                 btnAllNumbers5.Text = "Maturity:(11)"
                 lbl5.Text = "11"
@@ -996,9 +997,9 @@ Partial Public Class Form1
 
             Dim strfile4 As String
 
-            ' The file choice tests nuni only against 11, 22 and 33, not against the longer list
-            ' used for the label above. Any other value falls through to sandy.
-            If nuni = 11 Then
+            ' The file choice tests nuni against the same totals as the label above. Any other
+            ' value falls through to sandy.
+            If nuni = 11 Or nuni = 29 Or nuni = 38 Or nuni = 47 Or nuni = 56 Or nuni = 65 Or nuni = 74 Or nuni = 83 Or nuni = 92 Then
                 strfile4 = path & "\media/Maturity/11.RTF"
             ElseIf nuni = 22 Then
                 strfile4 = path & "\media/Maturity/22.RTF"

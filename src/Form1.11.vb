@@ -237,11 +237,11 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Disposing ToolTip1 removes every hint it holds, not only the hint on this label.
+    ''' Once a name is typed, the hint on this label is removed; ToolTip1's other hints stay.
     ''' </summary>
     Private Sub lblDetail_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDetail.MouseHover
         If txtName.TextLength > 0 Then
-            Me.ToolTip1.Dispose()
+            Me.ToolTip1.SetToolTip(lblDetail, "")
         Else
             Me.ToolTip1.SetToolTip(lblDetail, "Please fill your name to get your Name Ralvaren...")
 

@@ -368,13 +368,18 @@ Partial Public Class Form1
             btnWhyWork.Text = "Why This Works        <"
         End If
         txtLink.Clear()
-        ' Image.FromFile keeps each JPEG file open until its image is disposed.
+        ' Image.FromFile keeps each JPEG file open until its image is disposed, so the pages shown
+        ' before are disposed once the new ones are in place.
+        Dim OldPages() As Image = {pic1Page.Image, pic2Page.Image, pic3Page.Image, pic4Page.Image, pic5Page.Image, pic6Page.Image}
         pic1Page.Image = Image.FromFile(path + "\media/Photos/Ralvaren1stP.jpg")
         pic2Page.Image = Image.FromFile(path + "\media/Photos/WelvovikstP.jpg")
         pic3Page.Image = Image.FromFile(path + "\media/Photos/Ralvaren3stP.jpg")
         pic4Page.Image = Image.FromFile(path + "\media/Photos/Ralvaren4stP.jpg")
         pic5Page.Image = Image.FromFile(path + "\media/Photos/Ralvaren5stP.jpg")
         pic6Page.Image = Image.FromFile(path + "\media/Photos/Ralvaren6stP.jpg")
+        For Each OldPage As Image In OldPages
+            If OldPage IsNot Nothing Then OldPage.Dispose()
+        Next
         pic1Page.Visible = True
         pic2Page.Visible = True
         pic3Page.Visible = True

@@ -604,29 +604,32 @@ Partial Public Class Form1
             ' This matches the order the save branch writes them in. A line whose name does not
             ' match is used up and ignored, so the control order must match the file. Text after a
             ' second "=" is not restored.
-            For Each Result In Your_Ralvaren.Controls
-                If TypeOf Result Is TextBox Then
-                    txtBox = CType(Result, TextBox)
-                    choppedArray = Split(sr.ReadLine, "=")
-                    If txtBox.Name = choppedArray(0) Then
-                        txtBox.Text = choppedArray(1)
+            Try
+                For Each Result In Your_Ralvaren.Controls
+                    If TypeOf Result Is TextBox Then
+                        txtBox = CType(Result, TextBox)
+                        choppedArray = Split(sr.ReadLine, "=")
+                        If txtBox.Name = choppedArray(0) Then
+                            txtBox.Text = choppedArray(1)
+                        End If
                     End If
-                End If
-            Next
-            For Each Result In Your_Ralvaren.Controls
-                If TypeOf Result Is ComboBox Then
-                    comboBox = CType(Result, ComboBox)
-                    choppedArray = Split(sr.ReadLine, "=")
-                    If comboBox.Name = choppedArray(0) Then
-                        ' The stored value is an index, so the list items must keep the same order
-                        ' between saving and opening.
-                        comboBox.SelectedIndex = CType(choppedArray(1), Integer)
+                Next
+                For Each Result In Your_Ralvaren.Controls
+                    If TypeOf Result Is ComboBox Then
+                        comboBox = CType(Result, ComboBox)
+                        choppedArray = Split(sr.ReadLine, "=")
+                        If comboBox.Name = choppedArray(0) Then
+                            ' The stored value is an index, so the list items must keep the same order
+                            ' between saving and opening.
+                            comboBox.SelectedIndex = CType(choppedArray(1), Integer)
 
+                        End If
                     End If
-                End If
-            Next
-            sr.Close()
-            fs.Close()
+                Next
+            Finally
+                sr.Close()
+                fs.Close()
+            End Try
         Else
             Dim vysledek As String
             SaveFileDialog1.InitialDirectory = custompath
@@ -655,7 +658,7 @@ Partial Public Class Form1
                 theFile = SaveFileDialog1.FileName
                 Dim fs As System.IO.FileStream
                 Dim sw As System.IO.StreamWriter
-                fs = New System.IO.FileStream(theFile, System.IO.FileMode.OpenOrCreate)
+                fs = New System.IO.FileStream(theFile, System.IO.FileMode.Create)
                 sw = New System.IO.StreamWriter(fs)
                 For Each Result In Your_Ralvaren.Controls
                     If TypeOf Result Is TextBox Then

@@ -334,9 +334,11 @@ Partial Public Class Form1
         ' The screenshot is saved under the first name typed. Save writes ".Bmp" and Start opens
         ' ".bmp"; these are the same file because Windows file names ignore case.
         ALLimage = Me.GetDecoratedFormImage()
-        ALLimage.Save(path & myNAME & ".Bmp", Imaging.ImageFormat.Bmp)
+        ALLimage.Save(path & "\" & myNAME & ".Bmp", Imaging.ImageFormat.Bmp)
+        ALLimage.Dispose()
         ' Process.Start on a file path opens it in the program Windows associates with .bmp files.
-        PP = System.Diagnostics.Process.Start(path & txtName.Text & ".bmp")
+        PP = System.Diagnostics.Process.Start(path & "\" & txtName.Text & ".bmp")
+        If Not PP Is Nothing Then PP.Dispose()
 
     End Sub
 
@@ -360,6 +362,9 @@ Partial Public Class Form1
 
         ' The bitmap's HDC must be released before the bitmap is used or saved.
         mg.ReleaseHdc(dc1)
+        ReleaseDC(Me.Handle, dc2)
+        mg.Dispose()
+        g.Dispose()
 
         Return bmp
 

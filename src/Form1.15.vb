@@ -432,8 +432,8 @@ Partial Public Class Form1
 
         CombDay.Items.Clear()
         ' SelectedIndex 1 is February. The year is BASEYEAR plus the year index, so the Years list
-        ' must run upward one year per entry. Divisibility by 4 is the only leap test applied.
-        If CombMonth.SelectedIndex = 1 And (CombYear.SelectedIndex + BASEYEAR) Mod 4 = 0 Then
+        ' must run upward one year per entry.
+        If CombMonth.SelectedIndex = 1 And Date.IsLeapYear(CombYear.SelectedIndex + BASEYEAR) Then
             maxDay = 29
         Else
             ' arrDaysInMonths is indexed by the month index, with 0 for January.
@@ -465,15 +465,18 @@ Partial Public Class Form1
         'combo month has 1 as february
         If CombMonth.SelectedIndex = 1 Then
             oldIndex = CombDay.SelectedIndex + 1
-            If ((CombYear.SelectedIndex + BASEYEAR) Mod 4 <> 0) Then
+            If Not Date.IsLeapYear(CombYear.SelectedIndex + BASEYEAR) Then
                 If CombDay.Items.Count = 29 Then
                     CombDay.Items.Clear()
                     For lCtr = 1 To 28
                         CombDay.Items.Add(lCtr)
                     Next
-                    ' A 29th of February in a non-leap year moves to the 28th (index 27).
+                    ' A 29th of February in a non-leap year moves to the 28th (index 27); any other
+                    ' day is kept.
                     If oldIndex = 29 Then
                         CombDay.SelectedIndex = 27
+                    Else
+                        CombDay.SelectedIndex = oldIndex - 1
                     End If
                 End If
             Else

@@ -44,7 +44,8 @@ Partial Public Class Form1
         If Result.HasRows Then
             Result.Read()
             CS.From1 = Me
-            sys = New Synonyms()
+            ' One window serves every word; a new one is made only once the last is closed.
+            If sys Is Nothing OrElse sys.IsDisposed Then sys = New Synonyms()
             Me.Cursor = Cursors.Default
             sys.Show()
             ' The position is set after Show, so intX and intY decide where the window opens.
@@ -151,10 +152,14 @@ Partial Public Class Form1
             lBytesProcessed = lBytesProcessed + CType(lBytesRead, Long)
             lBytesProcessed.ToString()
         End While
-        'clean up
-        cryptoFileStream.Close()
-        fsInputFile.Close()
-        fsOutputFile.Close()
+        'clean up; closing the crypto stream throws on a damaged file, and both files are
+        'still closed
+        Try
+            cryptoFileStream.Close()
+        Finally
+            fsInputFile.Close()
+            fsOutputFile.Close()
+        End Try
     End Sub
 
     Sub SwapTabPages(tp1 As TabPage, tp2 As TabPage, tp3 As TabPage, tp4 As TabPage, _

@@ -30,9 +30,9 @@ ByVal e As System.EventArgs) Handles cboMonths.SelectedIndexChanged
 
         cboDays.Items.Clear()
 
-        ' Index 1 is February. Any year whose value is divisible by 4 gets 29 days here. For
-        ' example, if index + BASEYEAR is 2024, then 2024 Mod 4 = 0.
-        If cboMonths.SelectedIndex = 1 And (cboYears.SelectedIndex + BASEYEAR) Mod 4 = 0 Then
+        ' Index 1 is February. A leap year gets 29 days here. For example, if index + BASEYEAR
+        ' is 2024, February has 29 days; in 1900 it has 28.
+        If cboMonths.SelectedIndex = 1 And Date.IsLeapYear(cboYears.SelectedIndex + BASEYEAR) Then
             'is leap year and month is Feb, set last day of Feb to 29
             iLastDayOfCurMonth = 29
         Else
@@ -106,6 +106,8 @@ ByVal e As System.EventArgs) Handles cboMonths.SelectedIndexChanged
         lbl4.Visible = False
         lbl5.Visible = False
 
+        ' The picture a sign block replaces is disposed after the last block.
+        Dim OldPicture As Image = PictureBox1.Image
         'Pisces
         If cboMonths.SelectedItem = "March" Then
             ' A month's days are split between two signs by a "<=" check in one block and a ">="
@@ -323,6 +325,7 @@ ByVal e As System.EventArgs) Handles cboMonths.SelectedIndexChanged
                 txtZodiac.Text = "Aries  (Mar 20 -- April 19):  Outgoing,  Extravert, Energetic, Dynamic, Courageous, Generous, Strong, Extravagant but sometimes can be arrogant, insecure, jealous, concerned with looks and others' opinion. "
             End If
         End If
+        If OldPicture IsNot Nothing AndAlso OldPicture IsNot PictureBox1.Image Then OldPicture.Dispose()
 
         Dim sourceStr As String
 

@@ -33,9 +33,9 @@ Partial Public Class Form1
             ' Year items are expected to run upward from BASEYEAR one per index, so index 0 is
             ' 1800.
             TI = Me.cboYears.SelectedIndex + BASEYEAR
-            ' Every year divisible by 4 gets 29 days; with BASEYEAR 1800, index 100 is 1900 and
-            ' gets 29.
-            If TI Mod 4 <> 0 Then
+            ' Leap years get 29 days; with BASEYEAR 1800, index 100 is 1900, which is not a leap
+            ' year and gets 28.
+            If Not Date.IsLeapYear(TI) Then
                 ' The Count test makes the rebuild happen only when the length must change, so an
                 ' unchanged list keeps its selection.
                 If Me.cboDays.Items.Count = 29 Then
@@ -43,9 +43,12 @@ Partial Public Class Form1
                     For TZ = 1 To 28 Step 1
                         Me.cboDays.Items.Add(TZ)
                     Next
-                    ' Day 29 no longer exists, so it falls back to the last entry, 28 (index 27).
+                    ' Day 29 no longer exists, so it falls back to the last entry, 28 (index 27); any
+                    ' other day is kept.
                     If TL = 29 Then
                         Me.cboDays.SelectedIndex = 27
+                    Else
+                        Me.cboDays.SelectedIndex = TL - 1
                     End If
                 End If
             Else

@@ -41,6 +41,8 @@ Partial Public Class Form1
         If Buttonsize.Parent Is Panel2 Then
             Buttonsize.Hide()
         End If
+        ' The picture a sign block replaces is disposed after the last block.
+        Dim OldPicture As Image = PictureBox1.Image
 
         ' Each month is split into two day ranges, one per sign, and every block is a separate If
         ' with no ElseIf. All blocks are tested on every click, so when two blocks match, the one
@@ -244,6 +246,7 @@ Partial Public Class Form1
                 txtZodiac.Text = "Aries  (Mar 20 -- April 19):  Outgoing,  Extravert, Energetic, Dynamic, Courageous, Generous, Strong, Extravagant but sometimes can be arrogant, insecure, jealous, concerned with looks and others' opinion. "
             End If
         End If
+        If OldPicture IsNot Nothing AndAlso OldPicture IsNot PictureBox1.Image Then OldPicture.Dispose()
 
         ' These controls are shown whether or not a block matched. If no month is selected, no
         ' block sets anything, so the picture, sign name and description shown are the ones left

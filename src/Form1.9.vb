@@ -262,6 +262,8 @@ Partial Public Class Form1
         lbl4.Visible = False
         lbl5.Visible = False
 
+        ' The picture a sign block replaces is disposed after the last block.
+        Dim OldPicture As Image = PictureBox1.Image
         ' The zodiac blocks below are separate If statements, not an ElseIf chain, so every block
         ' is tested. When two blocks match, the one further down wins. If no month is selected,
         ' SelectedItem compares unequal to every name, so nothing is set and the zodiac fields
@@ -479,6 +481,7 @@ Partial Public Class Form1
             End If
         Else
         End If
+        If OldPicture IsNot Nothing AndAlso OldPicture IsNot PictureBox1.Image Then OldPicture.Dispose()
 
         'this below holds lblmarraige
         lblZodiac2.Text = lblMarriageZodiac.Text

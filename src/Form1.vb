@@ -130,6 +130,7 @@ Partial Public Class Form1
     ''' Win32 expects it to be handed back with ReleaseDC when done.
     ''' </summary>
     Private Declare Auto Function GetWindowDC Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
+    Private Declare Function ReleaseDC Lib "user32" (ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As Integer
     ''' <summary>
     ''' The high bit of the result, a negative Short, means the key is down; the low bit gives the
     ''' toggle state of keys such as Caps Lock.

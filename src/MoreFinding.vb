@@ -18,19 +18,25 @@ Partial Public Class MoreFinding
 
     Private Sub picMoreBoss_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMoreBoss.Click
         ' FromFile throws if the file is missing or not an image, and then Close is never reached,
-        ' so the pop-up stays open.
+        ' so the pop-up stays open. The picture it replaces is disposed.
+        Dim OldPicture As Image = CD.From1.Lucky_Job.BackgroundImage
         CD.From1.Lucky_Job.BackgroundImage = System.Drawing.Bitmap.FromFile(path & "\media/boTrial.jpg")
+        If Not OldPicture Is Nothing Then OldPicture.Dispose()
         Me.Close()
     End Sub
 
     Private Sub picMoreCoworker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMoreCoworker.Click
+        Dim OldPicture As Image = CD.From1.Lucky_Job.BackgroundImage
         CD.From1.Lucky_Job.BackgroundImage = System.Drawing.Bitmap.FromFile(path & "\media/coWTrial.jpg")
+        If Not OldPicture Is Nothing Then OldPicture.Dispose()
         CD.From1.SetProcessWorkingSetSize()
         Me.Close()
     End Sub
 
     Private Sub picMoreHouse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMoreHouse.Click
+        Dim OldPicture As Image = CD.From1.Lucky_Job.BackgroundImage
         CD.From1.Lucky_Job.BackgroundImage = System.Drawing.Bitmap.FromFile(path & "\media/hmTrial.jpg")
+        If Not OldPicture Is Nothing Then OldPicture.Dispose()
         CD.From1.SetProcessWorkingSetSize()
         Me.Close()
     End Sub

@@ -50,6 +50,9 @@ Public Class BirthTests
                 Main.cboYears.SelectedItem = "2001"
                 Assert.Equal(28, Main.cboDays.Items.Count)
                 Assert.Equal(28, CInt(Main.cboDays.SelectedItem))
+                ChooseDate(Main, 2, 15, 2000)
+                Main.cboYears.SelectedItem = "2001"
+                Assert.Equal(15, CInt(Main.cboDays.SelectedItem))
             End Sub)
     End Sub
 

@@ -38,6 +38,25 @@ Public Class NameTests
     End Sub
 
     <Fact>
+    Public Sub TheMaturityNumberAddsTheBirthAndNameNumbers()
+        TestHost.Run(
+            Sub(Host)
+                Dim Main As Form1 = Analyse(Host)
+                ' January 1, 1997: birth 1; John Abe: 28 -> 1. 1 + 1 = 2, not the master 11.
+                BirthTests.ChooseDate(Main, 1, 1, 1997)
+                Main.txtLastName.Text = "Abe"
+                Main.btnCkName.PerformClick()
+                Assert.Equal({"1", "1", "2"}, {Main.lbl1.Text, Main.lbl2.Text, Main.lbl5.Text})
+                ' January 1, 1980: birth 2; John Ford: 45 -> 9. 2 + 9 = 11, and its reading.
+                BirthTests.ChooseDate(Main, 1, 1, 1980)
+                Main.txtLastName.Text = "Ford"
+                Main.btnCkName.PerformClick()
+                Assert.Equal({"2", "9", "11"}, {Main.lbl1.Text, Main.lbl2.Text, Main.lbl5.Text})
+                Assert.Contains("Your Maturity, The Number 11", Main.RichTex5front.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheDateAndMiddleNameQuestionsComeFirst()
         TestHost.Run(
             Sub(Host)

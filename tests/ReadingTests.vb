@@ -57,6 +57,7 @@ Public Class ReadingTests
                 Host.Answers.Enqueue(DialogResult.Yes)
                 Main.Close()
                 Assert.True(Main.IsDisposed)
+                Assert.Equal(2, Host.Shown.Count)
             End Sub)
     End Sub
 
