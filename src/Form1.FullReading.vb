@@ -187,8 +187,7 @@ Partial Public Class Form1
 
     Private Sub cboMonths_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboMonths.KeyUp
 
-        ' Key code 13 is Enter.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cboMonths.DroppedDown = True
         End If
 
@@ -337,7 +336,7 @@ Partial Public Class Form1
             ' Find has already scrolled to the match. Setting the length to 0 keeps the caret at
             ' the heading's start, so it stays in view without a highlight.
             txtPhotoCkickFront.Select()
-            txtPhotoCkickFront.SelectionLength = BASEYEAR
+            txtPhotoCkickFront.SelectionLength = 1800
             txtPhotoCkickFront.SelectionLength = 0
             Buttonsize.Visible = False
             CloseDAta = 1
@@ -504,7 +503,7 @@ Partial Public Class Form1
                 Exit Sub
             End If
             txtPhotoCkickFront.Select()
-            txtPhotoCkickFront.SelectionLength = BASEYEAR
+            txtPhotoCkickFront.SelectionLength = 1800
             txtPhotoCkickFront.SelectionLength = 0
             Buttonsize.Visible = False
             CloseDAta = 1
@@ -524,7 +523,7 @@ Partial Public Class Form1
                     Exit Sub
                 End If
                 txtPhotoCkickFront.Select()
-                txtPhotoCkickFront.SelectionLength = BASEYEAR
+                txtPhotoCkickFront.SelectionLength = 1800
                 txtPhotoCkickFront.SelectionLength = 0
                 Buttonsize.Visible = False
                 CloseDAta = 1
@@ -542,7 +541,7 @@ Partial Public Class Form1
                     Exit Sub
                 End If
                 txtPhotoCkickFront.Select()
-                txtPhotoCkickFront.SelectionLength = BASEYEAR
+                txtPhotoCkickFront.SelectionLength = 1800
                 txtPhotoCkickFront.SelectionLength = 0
                 Buttonsize.Visible = False
                 CloseDAta = 1
@@ -557,7 +556,7 @@ Partial Public Class Form1
                 Exit Sub
             End If
             txtPhotoCkickFront.Select()
-            txtPhotoCkickFront.SelectionLength = BASEYEAR
+            txtPhotoCkickFront.SelectionLength = 1800
             txtPhotoCkickFront.SelectionLength = 0
             Buttonsize.Visible = False
             CloseDAta = 1

@@ -285,11 +285,10 @@ Partial Public Class Form1
         ' The class admits letters, space, apostrophe and period; any other character matches.
         If objRegEx.IsMatch(strEntry) = True Then
             Msg = MessageBox.Show("This is not a valid entry. Please verify your entry, and try again..", "Invalid Information ", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
-            If Msg = 1 Then
+            If Msg = Windows.Forms.DialogResult.OK Then
 
                 ' A match means the text has at least one character, so Len - 1 is never negative.
                 ' Only the last character is removed, and the check runs again on the next key up.
-                ' Msg = 1 is DialogResult.OK.
                 strClean = Strings.Left(txtName.Text, Len(txtName.Text) - 1)
                 txtName.Text = strClean
                 txtName.Select()
@@ -375,7 +374,7 @@ Partial Public Class Form1
         "(More spaces are not allowed and nither (&), ($) (II) (III) and other carector should spell out" & ControlChars.NewLine &
         "check Ralvaren help for more details.", "Invalid Information ", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
 
-            If Msg = 1 Then
+            If Msg = Windows.Forms.DialogResult.OK Then
 
                 ' A match guarantees at least one character, and only the final one is dropped
                 ' after OK.
@@ -405,7 +404,7 @@ Partial Public Class Form1
         "(More spaces are not allowed and nither (&), ($) (II) (III) and other carector should spell out" & ControlChars.NewLine &
         "check Ralvaren help for more details.", "Invalid Information ", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
 
-            If Msg = 1 Then
+            If Msg = Windows.Forms.DialogResult.OK Then
 
                 strClean = Strings.Left(txtLastName.Text, Len(txtLastName.Text) - 1)
                 txtLastName.Text = strClean
@@ -545,7 +544,7 @@ Partial Public Class Form1
     End Sub
     Private Sub txtStutsBar2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
-        If e.KeyCode = 44 Then
+        If e.KeyCode = Keys.PrintScreen Then
             Msg = MessageBox.Show("You cannot copy this information.", "Copy Error", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
 
             If Msg = vbOK Then

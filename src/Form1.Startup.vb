@@ -294,7 +294,7 @@ Partial Public Class Form1
                 Next
 
                 ' it will cycle at add years from 1800 to 2010 to the cboYears drop down
-                For intMonths = 1800 To 2010
+                For intMonths = BASEYEAR To 2010
                     cboYears.Items.Add(CStr(intMonths))
                 Next
 

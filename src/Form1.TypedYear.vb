@@ -291,7 +291,7 @@ Partial Public Class Form1
         Else
             ' The accepted range is 1800 to 2010 inclusive, matching the message text. Focus is
             ' sent back to the box so the user must correct the year.
-            If CType(txtScutDate.Text, Double) > 2010 Or CType(txtScutDate.Text, Double) < 1800 Then
+            If CType(txtScutDate.Text, Double) > 2010 Or CType(txtScutDate.Text, Double) < BASEYEAR Then
                 Msg = MessageBox.Show("There seems to be an invalid entry in the year you have entered. " & vbCrLf _
                                       & "Only digits can be entered into this field. Make sure to enter a four digit year " & vbCrLf _
                                       & "between the years of 1800 – 2010 in the YYYY format.", "Invalid Information ", _
@@ -389,7 +389,7 @@ Partial Public Class Form1
         End If
         MyHelp.rtfHelp.Select()
         With MyHelp.rtfHelp
-            .SelectionLength = BASEYEAR
+            .SelectionLength = 1800
             .SelectionLength = 0
         End With
 
@@ -415,7 +415,7 @@ Partial Public Class Form1
         End If
         MyHelp.rtfHelp.Select()
         With MyHelp.rtfHelp
-            .SelectionLength = BASEYEAR
+            .SelectionLength = 1800
             .SelectionLength = 0
         End With
 
