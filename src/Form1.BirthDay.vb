@@ -34,39 +34,30 @@ Partial Public Class Form1
         Dim MMonth As MatchCollection
         MMonth = Regex.Matches(GetMonth, "1")
         MMonth = Regex.Matches(GetMonth, "1", RegexOptions.IgnoreCase)
-        Dim Myone As Decimal = MMonth.Count * 1
         Dim MMonth2 As MatchCollection
         MMonth2 = Regex.Matches(GetMonth, "2")
         MMonth2 = Regex.Matches(GetMonth, "2", RegexOptions.IgnoreCase)
-        Dim Myone2 As Decimal = MMonth2.Count * 2
         Dim MMonth3 As MatchCollection
         MMonth3 = Regex.Matches(GetMonth, "3")
         MMonth3 = Regex.Matches(GetMonth, "3", RegexOptions.IgnoreCase)
-        Dim Myone3 As Decimal = MMonth3.Count * 3
         Dim MMonth4 As MatchCollection
         MMonth4 = Regex.Matches(GetMonth, "4")
         MMonth4 = Regex.Matches(GetMonth, "4", RegexOptions.IgnoreCase)
-        Dim Myone4 As Decimal = MMonth4.Count * 4
         Dim MMonth5 As MatchCollection
         MMonth5 = Regex.Matches(GetMonth, "5")
         MMonth5 = Regex.Matches(GetMonth, "5", RegexOptions.IgnoreCase)
-        Dim Myone5 As Decimal = MMonth5.Count * 5
         Dim MMonth6 As MatchCollection
         MMonth6 = Regex.Matches(GetMonth, "6")
         MMonth6 = Regex.Matches(GetMonth, "6", RegexOptions.IgnoreCase)
-        Dim Myone6 As Decimal = MMonth6.Count * 6
         Dim MMonth7 As MatchCollection
         MMonth7 = Regex.Matches(GetMonth, "7")
         MMonth7 = Regex.Matches(GetMonth, "7", RegexOptions.IgnoreCase)
-        Dim Myone7 As Decimal = MMonth7.Count * 7
         Dim MMonth8 As MatchCollection
         MMonth8 = Regex.Matches(GetMonth, "8")
         MMonth8 = Regex.Matches(GetMonth, "8", RegexOptions.IgnoreCase)
-        Dim Myone8 As Decimal = MMonth8.Count * 8
         Dim MMonth9 As MatchCollection
         MMonth9 = Regex.Matches(GetMonth, "9")
         MMonth9 = Regex.Matches(GetMonth, "9", RegexOptions.IgnoreCase)
-        Dim Myone9 As Decimal = MMonth9.Count * 9
 
         Dim decMonth As Decimal
 
@@ -74,72 +65,57 @@ Partial Public Class Form1
         ' 2*1 = 2.
         decMonth = (MMonth2.Count * 2) + (MMonth3.Count * 3) + (MMonth.Count * 1) + (MMonth4.Count * 4) + (MMonth5.Count * 5) + (MMonth6.Count * 6) + (MMonth7.Count * 7) + (MMonth8.Count * 8) + (MMonth9.Count * 9)
         Dim I64Month As Int64
-        Dim I32Month As Int32
         ' The sum is always a whole number, so the conversion to Int64 does not change its value.
         I64Month = Convert.ToInt64(decMonth)
-        Dim Mydis As Int32
-        Dim NewCon2 As String
-        NewCon2 = ST.Num2String(I64Month)
+        Dim MyMonth As Int32
         ' CInt throws if the string returned by ST.Num2String is not numeric. That exception would
         ' leave the handler with the labels already cleared.
-        Mydis = CInt(NewCon2)
+        MyMonth = CInt(ST.Num2String(I64Month))
 
         'stringti
         Dim GetDay As String = TD
 
         ' This is the same digit count as for the month, applied to the day string. Day "29" gives
         ' 2 + 9 = 11, and day "10" gives 1.
-        Dim NMonth As MatchCollection
-        NMonth = Regex.Matches(GetDay, "1")
-        NMonth = Regex.Matches(GetDay, "1", RegexOptions.IgnoreCase)
-        Dim hrMonth As Decimal = NMonth.Count * 1
-        Dim NMonth2 As MatchCollection
-        NMonth2 = Regex.Matches(GetDay, "2")
-        NMonth2 = Regex.Matches(GetDay, "2", RegexOptions.IgnoreCase)
-        Dim hrMonth2 As Decimal = NMonth2.Count * 2
-        Dim NMonth3 As MatchCollection
-        NMonth3 = Regex.Matches(GetDay, "3")
-        NMonth3 = Regex.Matches(GetDay, "3", RegexOptions.IgnoreCase)
-        Dim hrMonth3 As Decimal = NMonth3.Count * 3
-        Dim NMonth4 As MatchCollection
-        NMonth4 = Regex.Matches(GetDay, "4")
-        NMonth4 = Regex.Matches(GetDay, "4", RegexOptions.IgnoreCase)
-        Dim hrMonth4 As Decimal = NMonth4.Count * 4
-        Dim NMonth5 As MatchCollection
-        NMonth5 = Regex.Matches(GetDay, "5")
-        NMonth5 = Regex.Matches(GetDay, "5", RegexOptions.IgnoreCase)
-        Dim hrMonth5 As Decimal = NMonth5.Count * 5
-        Dim NMonth6 As MatchCollection
-        NMonth6 = Regex.Matches(GetDay, "6")
-        NMonth6 = Regex.Matches(GetDay, "6", RegexOptions.IgnoreCase)
-        Dim hrMonth6 As Decimal = NMonth6.Count * 6
-        Dim NMonth7 As MatchCollection
-        NMonth7 = Regex.Matches(GetDay, "7")
-        NMonth7 = Regex.Matches(GetDay, "7", RegexOptions.IgnoreCase)
-        Dim hrMonth7 As Decimal = NMonth7.Count * 7
-        Dim NMonth8 As MatchCollection
-        NMonth8 = Regex.Matches(GetDay, "8")
-        NMonth8 = Regex.Matches(GetDay, "8", RegexOptions.IgnoreCase)
-        Dim hrMonth8 As Decimal = NMonth8.Count * 8
-        Dim NMonth9 As MatchCollection
-        NMonth9 = Regex.Matches(GetDay, "9")
-        NMonth9 = Regex.Matches(GetDay, "9", RegexOptions.IgnoreCase)
-        Dim hrMonth9 As Decimal = NMonth9.Count * 9
+        Dim NDay As MatchCollection
+        NDay = Regex.Matches(GetDay, "1")
+        NDay = Regex.Matches(GetDay, "1", RegexOptions.IgnoreCase)
+        Dim NDay2 As MatchCollection
+        NDay2 = Regex.Matches(GetDay, "2")
+        NDay2 = Regex.Matches(GetDay, "2", RegexOptions.IgnoreCase)
+        Dim NDay3 As MatchCollection
+        NDay3 = Regex.Matches(GetDay, "3")
+        NDay3 = Regex.Matches(GetDay, "3", RegexOptions.IgnoreCase)
+        Dim NDay4 As MatchCollection
+        NDay4 = Regex.Matches(GetDay, "4")
+        NDay4 = Regex.Matches(GetDay, "4", RegexOptions.IgnoreCase)
+        Dim NDay5 As MatchCollection
+        NDay5 = Regex.Matches(GetDay, "5")
+        NDay5 = Regex.Matches(GetDay, "5", RegexOptions.IgnoreCase)
+        Dim NDay6 As MatchCollection
+        NDay6 = Regex.Matches(GetDay, "6")
+        NDay6 = Regex.Matches(GetDay, "6", RegexOptions.IgnoreCase)
+        Dim NDay7 As MatchCollection
+        NDay7 = Regex.Matches(GetDay, "7")
+        NDay7 = Regex.Matches(GetDay, "7", RegexOptions.IgnoreCase)
+        Dim NDay8 As MatchCollection
+        NDay8 = Regex.Matches(GetDay, "8")
+        NDay8 = Regex.Matches(GetDay, "8", RegexOptions.IgnoreCase)
+        Dim NDay9 As MatchCollection
+        NDay9 = Regex.Matches(GetDay, "9")
+        NDay9 = Regex.Matches(GetDay, "9", RegexOptions.IgnoreCase)
 
 
         Dim decDay As Decimal
 
         ' This is the day digit sum. Single-digit days give the day itself, while days 10 to 31
         ' give the sum of their two digits.
-        decDay = (NMonth2.Count * 2) + (NMonth3.Count * 3) + (NMonth.Count * 1) + (NMonth4.Count * 4) + (NMonth5.Count * 5) + (NMonth6.Count * 6) + (NMonth7.Count * 7) + (NMonth8.Count * 8) + (NMonth9.Count * 9)
+        decDay = (NDay2.Count * 2) + (NDay3.Count * 3) + (NDay.Count * 1) + (NDay4.Count * 4) + (NDay5.Count * 5) + (NDay6.Count * 6) + (NDay7.Count * 7) + (NDay8.Count * 8) + (NDay9.Count * 9)
         Dim I64Day As Int64
-        Dim I32Day As Int32
         I64Day = Convert.ToInt64(decDay)
         Dim MyDay As Int32
-        Dim NewCondt As String
-        NewCondt = ST.Num2String(I64Day)
         ' CInt throws here as well if the returned string is not numeric.
-        MyDay = CInt(NewCondt)
+        MyDay = CInt(ST.Num2String(I64Day))
 
         'stringyr
         Dim Birthyear As String = TY
@@ -149,39 +125,30 @@ Partial Public Class Form1
         Dim Myear As MatchCollection
         Myear = Regex.Matches(Birthyear, "1")
         Myear = Regex.Matches(Birthyear, "1", RegexOptions.IgnoreCase)
-        Dim devYear As Decimal = Myear.Count * 1
         Dim Myear2 As MatchCollection
         Myear2 = Regex.Matches(Birthyear, "2")
         Myear2 = Regex.Matches(Birthyear, "2", RegexOptions.IgnoreCase)
-        Dim devYear2 As Decimal = Myear2.Count * 2
         Dim Myear3 As MatchCollection
         Myear3 = Regex.Matches(Birthyear, "3")
         Myear3 = Regex.Matches(Birthyear, "3", RegexOptions.IgnoreCase)
-        Dim devYear3 As Decimal = Myear3.Count * 3
         Dim Myear4 As MatchCollection
         Myear4 = Regex.Matches(Birthyear, "4")
         Myear4 = Regex.Matches(Birthyear, "4", RegexOptions.IgnoreCase)
-        Dim devYear4 As Decimal = Myear4.Count * 4
         Dim Myear5 As MatchCollection
         Myear5 = Regex.Matches(Birthyear, "5")
         Myear5 = Regex.Matches(Birthyear, "5", RegexOptions.IgnoreCase)
-        Dim devYear5 As Decimal = Myear5.Count * 5
         Dim Myear6 As MatchCollection
         Myear6 = Regex.Matches(Birthyear, "6")
         Myear6 = Regex.Matches(Birthyear, "6", RegexOptions.IgnoreCase)
-        Dim devYear6 As Decimal = Myear6.Count * 6
         Dim Myear7 As MatchCollection
         Myear7 = Regex.Matches(Birthyear, "7")
         Myear7 = Regex.Matches(Birthyear, "7", RegexOptions.IgnoreCase)
-        Dim devYear7 As Decimal = Myear7.Count * 7
         Dim Myear8 As MatchCollection
         Myear8 = Regex.Matches(Birthyear, "8")
         Myear8 = Regex.Matches(Birthyear, "8", RegexOptions.IgnoreCase)
-        Dim devYear8 As Decimal = Myear8.Count * 8
         Dim Myear9 As MatchCollection
         Myear9 = Regex.Matches(Birthyear, "9")
         Myear9 = Regex.Matches(Birthyear, "9", RegexOptions.IgnoreCase)
-        Dim devYear9 As Decimal = Myear9.Count * 9
 
 
         Dim decBirthYear As Decimal
@@ -189,7 +156,6 @@ Partial Public Class Form1
         ' This is the year digit sum. It is the value that goes into Right below, as decBirthYear.
         decBirthYear = (Myear2.Count * 2) + (Myear3.Count * 3) + (Myear.Count * 1) + (Myear4.Count * 4) + (Myear5.Count * 5) + (Myear6.Count * 6) + (Myear7.Count * 7) + (Myear8.Count * 8) + (Myear9.Count * 9)
         Dim I64BirthYear As Int64
-        Dim I32BirthYear As Int32
         I64BirthYear = Convert.ToInt64(decBirthYear)
         Dim MyBirthYear As Int32
         Dim NewBirthyear As String
@@ -204,10 +170,10 @@ Partial Public Class Form1
 
         ' This is the month part plus the day part, both after the ST.Num2String and CInt round
         ' trip.
-        Mineas = Mydis + MyDay
+        Mineas = MyMonth + MyDay
         Dim Right As Int32
         ' The year term is the raw digit sum decBirthYear, which is Decimal and is converted to
-        ' Int32 on assignment. With Mydis 3, MyDay 2 and year "1987", Right = 3 + 2 + 25 = 30.
+        ' Int32 on assignment. With MyMonth 3, MyDay 2 and year "1987", Right = 3 + 2 + 25 = 30.
         Right = Mineas + decBirthYear
 
         ' This list is 11 plus every two-digit number whose digits add to 11 (2+9, 3+8 and so on
@@ -486,8 +452,6 @@ Partial Public Class Form1
         'this below holds lblmarraige
         lblZodiac2.Text = lblMarriageZodiac.Text
 
-
-        Dim wow As Int32
     End Sub
 
 #End Region

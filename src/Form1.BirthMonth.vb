@@ -16,12 +16,11 @@ ByVal e As System.EventArgs) Handles cboMonths.SelectedIndexChanged
         lblFromBirth.ForeColor = Color.FromArgb(255, 128, 0)
         txtZodiac.ForeColor = Color.FromArgb(255, 128, 0)
 
-        Dim yY As Decimal
-        Dim mM As Decimal
-        Dim dD As Decimal
-        Dim FinalY As Integer
-        Dim FinalM As Integer
-        Dim FinalD As Integer
+        Dim decMonth As Decimal
+        Dim decDay As Decimal
+        Dim decBirthYear As Decimal
+        Dim MyMonth As Integer
+        Dim MyDay As Integer
         ' Read before the list is cleared, because Clear drops the selection. With no day selected
         ' this is 0, and the restore below puts SelectedIndex back to -1.
         Dim iDay As Long = cboDays.SelectedIndex + 1
@@ -340,66 +339,64 @@ rowMatches7, rowMatches8, rowMatches9 As MatchCollection
 
         rowMatches1 = Regex.Matches(sourceStr, "1", RegexOptions.IgnoreCase)
 
-        yY = rowMatches1.Count * 1
+        decMonth = rowMatches1.Count * 1
 
         rowMatches2 = Regex.Matches(sourceStr, "2")
 
         rowMatches2 = Regex.Matches(sourceStr, "2", RegexOptions.IgnoreCase)
 
-        yY = rowMatches2.Count * 2
+        decMonth = rowMatches2.Count * 2
 
         rowMatches3 = Regex.Matches(sourceStr, "3")
 
         rowMatches3 = Regex.Matches(sourceStr, "3", RegexOptions.IgnoreCase)
 
-        yY = rowMatches3.Count * 3
+        decMonth = rowMatches3.Count * 3
 
         rowMatches4 = Regex.Matches(sourceStr, "4")
 
         rowMatches4 = Regex.Matches(sourceStr, "4", RegexOptions.IgnoreCase)
 
-        yY = rowMatches4.Count * 4
+        decMonth = rowMatches4.Count * 4
 
         rowMatches5 = Regex.Matches(sourceStr, "5")
 
         rowMatches5 = Regex.Matches(sourceStr, "5", RegexOptions.IgnoreCase)
 
-        yY = rowMatches5.Count * 5
+        decMonth = rowMatches5.Count * 5
 
         rowMatches6 = Regex.Matches(sourceStr, "6")
 
         rowMatches6 = Regex.Matches(sourceStr, "6", RegexOptions.IgnoreCase)
 
-        yY = rowMatches6.Count * 6
+        decMonth = rowMatches6.Count * 6
 
         rowMatches7 = Regex.Matches(sourceStr, "7")
 
         rowMatches7 = Regex.Matches(sourceStr, "7", RegexOptions.IgnoreCase)
 
-        yY = rowMatches7.Count * 7
+        decMonth = rowMatches7.Count * 7
 
         rowMatches8 = Regex.Matches(sourceStr, "8")
 
         rowMatches8 = Regex.Matches(sourceStr, "8", RegexOptions.IgnoreCase)
 
-        yY = rowMatches8.Count * 8
+        decMonth = rowMatches8.Count * 8
 
         rowMatches9 = Regex.Matches(sourceStr, "9")
 
         rowMatches9 = Regex.Matches(sourceStr, "9", RegexOptions.IgnoreCase)
 
-        yY = rowMatches9.Count * 9
+        decMonth = rowMatches9.Count * 9
 
         ' This is the digit sum of sourceStr: each digit's count times its value, with zeros
         ' adding nothing. For TM = "12" it is 1*1 + 1*2 = 3, and for "10" it is 1.
-        yY = CDec(rowMatches2.Count * 2 + rowMatches3.Count * 3 + rowMatches1.Count * 1 + rowMatches4.Count * 4 + rowMatches5.Count * 5 + rowMatches6.Count * 6 + rowMatches7.Count * 7 + rowMatches8.Count * 8 + rowMatches9.Count * 9)
+        decMonth = CDec(rowMatches2.Count * 2 + rowMatches3.Count * 3 + rowMatches1.Count * 1 + rowMatches4.Count * 4 + rowMatches5.Count * 5 + rowMatches6.Count * 6 + rowMatches7.Count * 7 + rowMatches8.Count * 8 + rowMatches9.Count * 9)
 
         ' The sum is always a whole number, so this conversion loses nothing.
-        Dim yY2 As Int64 = Convert.ToInt64(yY)
+        MyMonth = ST.Num2String(Convert.ToInt64(decMonth))
 
-        FinalY = ST.Num2String(yY2)
-
-        ' Same digit sum as above, now over TD and stored in mM.
+        ' Same digit sum as above, now over TD and stored in decDay.
         sourceStr = CStr(TD)
 
 
@@ -410,63 +407,61 @@ rowMatche27, rowMatche28, rowMatche29 As MatchCollection
 
         rowMatche21 = Regex.Matches(sourceStr, "1", RegexOptions.IgnoreCase)
 
-        mM = rowMatche21.Count * 1
+        decDay = rowMatche21.Count * 1
 
         rowMatche22 = Regex.Matches(sourceStr, "2")
 
         rowMatche22 = Regex.Matches(sourceStr, "2", RegexOptions.IgnoreCase)
 
-        mM = rowMatche22.Count * 2
+        decDay = rowMatche22.Count * 2
 
         rowMatche23 = Regex.Matches(sourceStr, "3")
 
         rowMatche23 = Regex.Matches(sourceStr, "3", RegexOptions.IgnoreCase)
 
-        mM = rowMatche23.Count * 3
+        decDay = rowMatche23.Count * 3
 
         rowMatche24 = Regex.Matches(sourceStr, "4")
 
         rowMatche24 = Regex.Matches(sourceStr, "4", RegexOptions.IgnoreCase)
 
-        mM = rowMatche24.Count * 4
+        decDay = rowMatche24.Count * 4
 
         rowMatche25 = Regex.Matches(sourceStr, "5")
 
         rowMatche25 = Regex.Matches(sourceStr, "5", RegexOptions.IgnoreCase)
 
-        mM = rowMatche25.Count * 5
+        decDay = rowMatche25.Count * 5
 
         rowMatche26 = Regex.Matches(sourceStr, "6")
 
         rowMatche26 = Regex.Matches(sourceStr, "6", RegexOptions.IgnoreCase)
 
-        mM = rowMatche26.Count * 6
+        decDay = rowMatche26.Count * 6
 
         rowMatche27 = Regex.Matches(sourceStr, "7")
 
         rowMatche27 = Regex.Matches(sourceStr, "7", RegexOptions.IgnoreCase)
 
-        mM = rowMatche27.Count * 7
+        decDay = rowMatche27.Count * 7
 
         rowMatche28 = Regex.Matches(sourceStr, "8")
 
         rowMatche28 = Regex.Matches(sourceStr, "8", RegexOptions.IgnoreCase)
 
-        mM = rowMatche28.Count * 8
+        decDay = rowMatche28.Count * 8
 
         rowMatche29 = Regex.Matches(sourceStr, "9")
 
         rowMatche29 = Regex.Matches(sourceStr, "9", RegexOptions.IgnoreCase)
 
-        mM = rowMatche29.Count * 9
+        decDay = rowMatche29.Count * 9
 
-        mM = CDec(rowMatche22.Count * 2 + rowMatche23.Count * 3 + rowMatche21.Count * 1 + rowMatche24.Count * 4 + rowMatche25.Count * 5 + rowMatche26.Count * 6 + rowMatche27.Count * 7 + rowMatche28.Count * 8 + rowMatche29.Count * 9)
+        decDay = CDec(rowMatche22.Count * 2 + rowMatche23.Count * 3 + rowMatche21.Count * 1 + rowMatche24.Count * 4 + rowMatche25.Count * 5 + rowMatche26.Count * 6 + rowMatche27.Count * 7 + rowMatche28.Count * 8 + rowMatche29.Count * 9)
 
-        Dim yY21 As Int64 = Convert.ToInt64(mM)
+        MyDay = ST.Num2String(Convert.ToInt64(decDay))
 
-        FinalM = ST.Num2String(yY21)
-
-        ' Same digit sum again over TY, stored in dD. For TY = "1990" it is 1 + 9 + 9 = 19.
+        ' Same digit sum again over TY, stored in decBirthYear. For TY = "1990" it is 1 + 9 + 9 = 19.
         sourceStr = CStr(TY)
 
 
@@ -477,66 +472,62 @@ rowMatch27, rowMatch28, rowMatch29 As MatchCollection
 
         rowMatch21 = Regex.Matches(sourceStr, "1", RegexOptions.IgnoreCase)
 
-        dD = rowMatch21.Count * 1
+        decBirthYear = rowMatch21.Count * 1
 
         rowMatch22 = Regex.Matches(sourceStr, "2")
 
         rowMatch22 = Regex.Matches(sourceStr, "2", RegexOptions.IgnoreCase)
 
-        dD = rowMatch22.Count * 2
+        decBirthYear = rowMatch22.Count * 2
 
         rowMatch23 = Regex.Matches(sourceStr, "3")
 
         rowMatch23 = Regex.Matches(sourceStr, "3", RegexOptions.IgnoreCase)
 
-        dD = rowMatch23.Count * 3
+        decBirthYear = rowMatch23.Count * 3
 
         rowMatch24 = Regex.Matches(sourceStr, "4")
 
         rowMatch24 = Regex.Matches(sourceStr, "4", RegexOptions.IgnoreCase)
 
-        dD = rowMatch24.Count * 4
+        decBirthYear = rowMatch24.Count * 4
 
         rowMatch25 = Regex.Matches(sourceStr, "5")
 
         rowMatch25 = Regex.Matches(sourceStr, "5", RegexOptions.IgnoreCase)
 
-        dD = rowMatch25.Count * 5
+        decBirthYear = rowMatch25.Count * 5
 
         rowMatch26 = Regex.Matches(sourceStr, "6")
 
         rowMatch26 = Regex.Matches(sourceStr, "6", RegexOptions.IgnoreCase)
 
-        dD = rowMatch26.Count * 6
+        decBirthYear = rowMatch26.Count * 6
 
         rowMatch27 = Regex.Matches(sourceStr, "7")
 
         rowMatch27 = Regex.Matches(sourceStr, "7", RegexOptions.IgnoreCase)
 
-        dD = rowMatch27.Count * 7
+        decBirthYear = rowMatch27.Count * 7
 
         rowMatch28 = Regex.Matches(sourceStr, "8")
 
         rowMatch28 = Regex.Matches(sourceStr, "8", RegexOptions.IgnoreCase)
 
-        dD = rowMatch28.Count * 8
+        decBirthYear = rowMatch28.Count * 8
 
         rowMatch29 = Regex.Matches(sourceStr, "9")
 
         rowMatch29 = Regex.Matches(sourceStr, "9", RegexOptions.IgnoreCase)
 
-        dD = rowMatch29.Count * 9
+        decBirthYear = rowMatch29.Count * 9
 
-        dD = CDec(rowMatch22.Count * 2 + rowMatch23.Count * 3 + rowMatch21.Count * 1 + rowMatch24.Count * 4 + rowMatch25.Count * 5 + rowMatch26.Count * 6 + rowMatch27.Count * 7 + rowMatch28.Count * 8 + rowMatch29.Count * 9)
+        decBirthYear = CDec(rowMatch22.Count * 2 + rowMatch23.Count * 3 + rowMatch21.Count * 1 + rowMatch24.Count * 4 + rowMatch25.Count * 5 + rowMatch26.Count * 6 + rowMatch27.Count * 7 + rowMatch28.Count * 8 + rowMatch29.Count * 9)
 
-        Dim yY22 As Int64 = Convert.ToInt64(dD)
-
-        FinalD = ST.Num2String(yY22)
-
-        ' Adds the TM and TD results to dD, the year's digit sum. Integer plus Decimal gives a
+        ' Adds the TM and TD results to decBirthYear, the year's digit sum. Integer plus Decimal gives a
         ' Decimal, and CInt turns it back to Integer. All parts are whole numbers, so nothing is
         ' rounded.
-        Dim bY As Int32 = CInt(FinalY + FinalM + dD)
+        Dim bY As Int32 = CInt(MyMonth + MyDay + decBirthYear)
 
         ' The digits of each of these nine totals add up to 11 (2+9, 3+8, ..., 9+2), so each one
         ' is shown as the master number 11.
