@@ -11,14 +11,14 @@ Partial Public Class Form1
         ' The article is stored encrypted under media/Proof and decrypted to a temporary RTF in
         ' media, because the rich text box loads from a file path. Windows accepts both "\" and
         ' "/" as separators, so the mixed path resolves.
-        Dim File_To_Encrypt As String = path + "\media/Proof/Quran.rtf"
+        Dim File_To_Decrypt As String = path + "\media/Proof/Quran.rtf"
         Dim PassPhraseByteArray As Byte()
         Dim SaltValueByteArray As Byte()
         PassPhraseByteArray = GetKeyByteArray("PASSPHRASE_PLACEHOLDER")
         SaltValueByteArray = GetKeyByteArray("SALT_PLACEHOLDER")
         ' Decrypts Quran.rtf into txtLink4.RTF. Each article handler writes its own temporary
         ' name: 4 for Quran, 5 for Bible, 6 for Torah and 7 for Hinduism.
-        EncryptOrDecryptFile(File_To_Encrypt, path + "\media/txtLink4.RTF", PassPhraseByteArray, SaltValueByteArray, _
+        EncryptOrDecryptFile(File_To_Decrypt, path + "\media/txtLink4.RTF", PassPhraseByteArray, SaltValueByteArray, _
                          CryptoAction.actionDecrypt)
         ' LoadFile must run before the delete below. The text box reads the whole file here and
         ' keeps the text after the file is gone.
@@ -28,7 +28,6 @@ Partial Public Class Form1
         ' The trailing ">" marks the topic on screen. The hover handlers play a sound only for
         ' buttons whose text ends in "<", so the current topic stays silent on hover.
         btnQuran.Text = "Numerology In The Quran                          >"
-        Dim s As New SoundClass
         SoundNIMClickMute()
         ' The selected topic is drawn in orange (red 255, green 128, blue 0, full opacity from the
         ' three-argument FromArgb) on light gray. Every other side button is reset to black on
@@ -95,18 +94,17 @@ Partial Public Class Form1
         txtLink.Show()
         txtLink.Clear()
         ' Same steps as the Quran handler, with Bible.rtf and the temporary file txtLink5.RTF.
-        Dim File_To_Encrypt As String = path + "\media/Proof/Bible.rtf"
+        Dim File_To_Decrypt As String = path + "\media/Proof/Bible.rtf"
         Dim PassPhraseByteArray As Byte()
         Dim SaltValueByteArray As Byte()
         PassPhraseByteArray = GetKeyByteArray("PASSPHRASE_PLACEHOLDER")
         SaltValueByteArray = GetKeyByteArray("SALT_PLACEHOLDER")
-        EncryptOrDecryptFile(File_To_Encrypt, path + "\media/txtLink5.RTF", PassPhraseByteArray, SaltValueByteArray, _
+        EncryptOrDecryptFile(File_To_Decrypt, path + "\media/txtLink5.RTF", PassPhraseByteArray, SaltValueByteArray, _
                          CryptoAction.actionDecrypt)
         txtLink.LoadFile(path + "\media/txtLink5.RTF")
         File.Delete(path + "\media/txtLink5.RTF")
         ' Marks this button as the shown topic, as in the Quran handler.
         btnBible.Text = "Numerology In The Bible                            >"
-        Dim s As New SoundClass
         SoundNIMClickMute()
         btnBible.ForeColor = Color.FromArgb(255, 128, 0)
         btnBible.BackColor = Color.LightGray
@@ -165,17 +163,16 @@ Partial Public Class Form1
         txtLink.Show()
         txtLink.Clear()
         ' Same steps as the Quran handler, with Torah.rtf and the temporary file txtLink6.RTF.
-        Dim File_To_Encrypt As String = path + "\media/Proof/Torah.rtf"
+        Dim File_To_Decrypt As String = path + "\media/Proof/Torah.rtf"
         Dim PassPhraseByteArray As Byte()
         Dim SaltValueByteArray As Byte()
         PassPhraseByteArray = GetKeyByteArray("PASSPHRASE_PLACEHOLDER")
         SaltValueByteArray = GetKeyByteArray("SALT_PLACEHOLDER")
-        EncryptOrDecryptFile(File_To_Encrypt, path + "\media/txtLink6.RTF", PassPhraseByteArray, SaltValueByteArray, _
+        EncryptOrDecryptFile(File_To_Decrypt, path + "\media/txtLink6.RTF", PassPhraseByteArray, SaltValueByteArray, _
                          CryptoAction.actionDecrypt)
         txtLink.LoadFile(path + "\media/txtLink6.RTF")
         File.Delete(path + "\media/txtLink6.RTF")
         bthTorah.Text = "Numerology In The Torah                           >"
-        Dim s As New SoundClass
         SoundNIMClickMute()
         bthTorah.ForeColor = Color.FromArgb(255, 128, 0)
         bthTorah.BackColor = Color.LightGray
@@ -233,17 +230,16 @@ Partial Public Class Form1
         txtLink.Show()
         txtLink.Clear()
         ' Same steps as the Quran handler, with Hindu.rtf and the temporary file txtLink7.RTF.
-        Dim File_To_Encrypt As String = path + "\media/Proof/Hindu.rtf"
+        Dim File_To_Decrypt As String = path + "\media/Proof/Hindu.rtf"
         Dim PassPhraseByteArray As Byte()
         Dim SaltValueByteArray As Byte()
         PassPhraseByteArray = GetKeyByteArray("PASSPHRASE_PLACEHOLDER")
         SaltValueByteArray = GetKeyByteArray("SALT_PLACEHOLDER")
-        EncryptOrDecryptFile(File_To_Encrypt, path + "\media/txtLink7.RTF", PassPhraseByteArray, SaltValueByteArray, _
+        EncryptOrDecryptFile(File_To_Decrypt, path + "\media/txtLink7.RTF", PassPhraseByteArray, SaltValueByteArray, _
                          CryptoAction.actionDecrypt)
         txtLink.LoadFile(path + "\media/txtLink7.RTF")
         File.Delete(path + "\media/txtLink7.RTF")
         btnGita.Text = "Numerology In The       Hinduism                    >"
-        Dim s As New SoundClass
         SoundNIMClickMute()
         btnGita.ForeColor = Color.FromArgb(255, 128, 0)
         btnGita.BackColor = Color.LightGray
@@ -346,7 +342,6 @@ Partial Public Class Form1
         btnAboutUs.BackColor = Color.White
         btnWhyWork.ForeColor = Color.Black
         btnWhyWork.BackColor = Color.White
-        Dim s As New SoundClass
         SoundNIMClickMute()
         ' "How To" marks no button with ">". After this chain no topic button holds the marker, so
         ' all of them play the hover sound.
@@ -409,7 +404,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub btnHowTo_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHowTo.MouseEnter
         btnHowTo.ForeColor = Color.Red
-        Dim s As New SoundClass
         SoundNIMOverMute()
     End Sub
 
@@ -417,7 +411,6 @@ Partial Public Class Form1
         ' The hover sound plays only when this button does not hold the ">" marker, that is, when
         ' it is not the topic on screen.
         If btnWhatRalvaren.Text = "What Is Ralvaren       <" Then
-            Dim s As New SoundClass
             SoundNIMOverMute()
         End If
     End Sub
@@ -435,7 +428,6 @@ Partial Public Class Form1
     Private Sub btnWhatAstrolo_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWhatAstrolo.MouseEnter
         ' The hover sound plays only when this button is not the topic on screen.
         If btnWhatAstrolo.Text = "What Is Astrology      <" Then
-            Dim s As New SoundClass
             SoundNIMOverMute()
         End If
     End Sub
@@ -444,7 +436,6 @@ Partial Public Class Form1
         ' The text must match exactly, including the curly apostrophe, or this button never plays
         ' the hover sound.
         If btnHistory.Text = "Ralvaren’s History      <" Then
-            Dim s As New SoundClass
             SoundNIMOverMute()
         End If
     End Sub
@@ -452,7 +443,6 @@ Partial Public Class Form1
     Private Sub btnQuran_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuran.MouseEnter
         ' The hover sound plays only when this button is not the topic on screen.
         If btnQuran.Text = "Numerology In The Quran                          <" Then
-            Dim s As New SoundClass
             SoundNIMOverMute()
         End If
     End Sub
@@ -460,7 +450,6 @@ Partial Public Class Form1
     Private Sub btnBible_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBible.MouseEnter
         ' The hover sound plays only when this button is not the topic on screen.
         If btnBible.Text = "Numerology In The Bible                            <" Then
-            Dim s As New SoundClass
             SoundNIMOverMute()
         End If
     End Sub
@@ -468,7 +457,6 @@ Partial Public Class Form1
     Private Sub bthTorah_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bthTorah.MouseEnter
         ' The hover sound plays only when this button is not the topic on screen.
         If bthTorah.Text = "Numerology In The Torah                           <" Then
-            Dim s As New SoundClass
             SoundNIMOverMute()
         End If
     End Sub
@@ -476,14 +464,12 @@ Partial Public Class Form1
     Private Sub btnGita_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGita.MouseEnter
         ' The hover sound plays only when this button is not the topic on screen.
         If btnGita.Text = "Numerology In The       Hinduism                    <" Then
-            Dim s As New SoundClass
             SoundNIMOverMute()
         End If
     End Sub
 
     Private Sub btnAboutUs_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAboutUs.MouseEnter
         ' This button's text is never compared, so it plays the hover sound on every entry.
-        Dim s As New SoundClass
         SoundNIMOverMute()
     End Sub
 

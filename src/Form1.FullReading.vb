@@ -71,16 +71,14 @@ Partial Public Class Form1
     End Sub
     Private Sub txtZodiac_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtZodiac.MouseUp
         If btngrammerHelp.Text = "ON" Then
-            Dim HowLong As Integer
             Dim strsplit() As String
             Dim data As String = txtZodiac.SelectedText
             Dim selectedwords As String
-            ' The selection is split on commas, full stops, spaces and apostrophes. HowLong is
-            ' never assigned, so it stays 0 and only the first piece is looked up; selecting
-            ' "star, sign" looks up "star". An empty selection gives one empty piece, so index 0
-            ' always exists.
+            ' The selection is split on commas, full stops, spaces and apostrophes, and only the
+            ' first piece is looked up; selecting "star, sign" looks up "star". An empty selection
+            ' gives one empty piece, so index 0 always exists.
             strsplit = data.Split(",,., ,'".ToCharArray)
-            selectedwords = strsplit(HowLong)
+            selectedwords = strsplit(0)
             DisplayDictionary(selectedwords)
             txtZodiac.SelectionLength = 0
         End If
@@ -101,8 +99,7 @@ Partial Public Class Form1
     End Sub
     Private Sub txtPhotoCkickFront_Mouseup(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtPhotoCkickFront.MouseUp
         If btngrammerHelp.Text = "ON" Then
-            Dim saving As String = txtPhotoCkickFront.SelectedText
-            DisplayDictionary(saving)
+            DisplayDictionary(txtPhotoCkickFront.SelectedText)
             txtPhotoCkickFront.SelectionLength = 0
         End If
         MouseCursor = False
@@ -348,15 +345,9 @@ Partial Public Class Form1
     ''' media\NumWithZod\7withLeo.RTF.
     ''' </summary>
     Private Sub btnclickpic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclickpic.Click
-        Dim strenc As String
-        Dim strdec As String
         Dim destFile As String
-        Dim snc As Byte()
-        Dim dec As Byte()
-        Dim rtfjoin4 As String
-        Dim rtfjoin3 As String
-        Dim rtfjoin2 As String
-        Dim rtfjoin5 As String
+        Dim IV As Byte()
+        Dim Key As Byte()
         TopMost = False
         ErrorProvider1.Dispose()
         ' ">" means Buttonsize is in its collapsed state; clicking it returns the buttons to
@@ -376,9 +367,7 @@ Partial Public Class Form1
         btnDockFalse.Visible = True
         txtPhotoCkickFront.Visible = True
 
-        strenc = lblFromBirth.Text
-        strdec = lblMarriageZodiac.Text
-        destFile = strenc & "with" & strdec
+        destFile = lblFromBirth.Text & "with" & lblMarriageZodiac.Text
 
         ' If no file exists for this pair, a message is shown, the reading view is closed again,
         ' and CloseDAta is left unchanged.
@@ -391,32 +380,28 @@ Partial Public Class Form1
             Dim joinnefile As String
             joinnefile = path & "\media/NumWithZod\" & destFile & ".RTF"
 
-            dec = GetKeyByteArray("CHANGEME")
-            snc = GetKeyByteArray("CHANGEME")
+            Key = GetKeyByteArray("CHANGEME")
+            IV = GetKeyByteArray("CHANGEME")
 
             ' The file is decrypted to the fixed name 20.RTF, loaded, and deleted at once. Two
             ' readings built at the same moment would share that name.
-            EncryptOrDecryptFile(joinnefile, path & "\media/NumWithZod/20.RTF", dec, snc, Form1.CryptoAction.actionDecrypt)
+            EncryptOrDecryptFile(joinnefile, path & "\media/NumWithZod/20.RTF", Key, IV, CryptoAction.actionDecrypt)
             rtfFinal.LoadFile(path & "\media/NumWithZod/20.RTF")
             File.Delete(path & "\media/NumWithZod/20.RTF")
 
             ' Sections 5, 4, 3 and 2 are each inserted at rtfFinal's current selection, in that
             ' order. Reordering these lines changes how the combined reading is laid out.
-            rtfjoin5 = RichTex5front.Rtf
-            rtfFinal.SelectedRtf = rtfjoin5
-            rtfjoin4 = RichTex4front.Rtf
-            rtfFinal.SelectedRtf = rtfjoin4
-            rtfjoin3 = RichTex3front.Rtf
-            rtfFinal.SelectedRtf = rtfjoin3
-            rtfjoin2 = RichTex2front.Rtf
-            rtfFinal.SelectedRtf = rtfjoin2
+            rtfFinal.SelectedRtf = RichTex5front.Rtf
+            rtfFinal.SelectedRtf = RichTex4front.Rtf
+            rtfFinal.SelectedRtf = RichTex3front.Rtf
+            rtfFinal.SelectedRtf = RichTex2front.Rtf
             txtPhotoCkickFront.Rtf = rtfFinal.Rtf
 
             Buttonsize.Visible = False
             CloseDAta = 1
         End If
     End Sub
-    Private Sub txtboxChild_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtZodiac.Leave, txtLink.Leave
+    Private Sub txtZodiac_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtZodiac.Leave, txtLink.Leave
         sys.Hide()
     End Sub
     Private Sub lblYourRalvaren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblYourRalvaren.Click, lbl2.Click
@@ -663,7 +648,7 @@ Partial Public Class Form1
                     If TypeOf Result Is TextBox Then
                         Custom = CType(Result, TextBox)
 
-                        sw.WriteLine(Custom.Name & "=" & CType(Custom.Text, String))
+                        sw.WriteLine(Custom.Name & "=" & Custom.Text)
                     End If
                 Next
                 For Each Result In Your_Ralvaren.Controls

@@ -211,7 +211,7 @@ Partial Public Class Form1
         Cusfrm.ShowDialog()
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnCheckF.Click
+    Private Sub btnUnCheckF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnCheckF.Click
         Dim c As Object
 
         ' Panel1.Controls lists only direct children, so check boxes inside nested containers are
@@ -561,8 +561,8 @@ Partial Public Class Form1
         Select Case button
             Case Windows.Forms.MouseButtons.Left
                 ' Counting from the reset on mouse leave, the balloon shows on the sixth left
-                ' press in a row (m goes 0 to 5), then counting restarts.
-                If m = 5 Then
+                ' press in a row (ckNameClicks goes 0 to 5), then counting restarts.
+                If ckNameClicks = 5 Then
                     TT1.Style = CBalloonToolTip.ttStyleEnum.TTBalloon 'set the tooltip to be a ballon style
                     TT1.Icon = CBalloonToolTip.ttIconType.TTIconError 'set the icon that will appear in the ballon
                     TT1.TipText = "Only Click Once on This Button."
@@ -572,9 +572,9 @@ Partial Public Class Form1
                     ttY = btnCkName.Height - 1
                     TT1.Show(ttX, ttY, btnCkName.Handle.ToInt32)
 
-                    m = 0
+                    ckNameClicks = 0
                 Else
-                    m = m + 1
+                    ckNameClicks = ckNameClicks + 1
 
                 End If
             Case Windows.Forms.MouseButtons.Right
@@ -586,7 +586,7 @@ Partial Public Class Form1
     Private Sub btnCkName_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCkName.MouseLeave
 
         ' Leaving resets the counter, so the presses must be consecutive while over the button.
-        m = 0
+        ckNameClicks = 0
         TT1.Destroy()
     End Sub
     Private Sub btngrammerHelp_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btngrammerHelp.MouseDown
@@ -599,7 +599,7 @@ Partial Public Class Form1
             Case Windows.Forms.MouseButtons.Left
                 ' Counting from the reset on mouse leave, the balloon shows on the second left
                 ' press in a row.
-                If mHP = 1 Then
+                If grammerHelpClicks = 1 Then
                     TT1.Style = CBalloonToolTip.ttStyleEnum.TTBalloon 'set the tooltip to be a ballon style
                     TT1.Icon = CBalloonToolTip.ttIconType.TTIconError 'set the icon that will appear in the ballon
                     TT1.TipText = "Only Click Once on This Button."
@@ -608,10 +608,10 @@ Partial Public Class Form1
                     ttX = 0 'ttx and tty set the screen coordinates of the tooltip
                     ttY = btngrammerHelp.Height - 1
                     TT1.Show(ttX, ttY, btngrammerHelp.Handle.ToInt32)
-                    mHP = 0
+                    grammerHelpClicks = 0
                 Else
 
-                    mHP = mHP + 1
+                    grammerHelpClicks = grammerHelpClicks + 1
                 End If
             Case Windows.Forms.MouseButtons.Right
             Case Windows.Forms.MouseButtons.Middle
@@ -619,7 +619,7 @@ Partial Public Class Form1
     End Sub
     Private Sub btngrammerHelp_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btngrammerHelp.MouseLeave
 
-        mHP = 0
+        grammerHelpClicks = 0
         TT1.Destroy()
     End Sub
 
@@ -732,7 +732,7 @@ Partial Public Class Form1
         Me.TopMost = False
     End Sub
 
-    Private Sub mnuFont_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFont.Click
+    Private Sub mnuFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFont.Click
         ' изменяем текущий шрифт
         FontDialog1.Reset()
         FontDialog1.ShowDialog()

@@ -252,7 +252,7 @@ Partial Public Class Form1
     ''' DefaultDesktopOnly shows the box on the active desktop instead of as a child of this form.
     ''' </summary>
     Public Sub ShowTheMessageBox()
-        Dim result As DialogResult = MessageBox.Show("Ralvaren has detected some missing or corrupt files." & vbCrLf + _
+        MessageBox.Show("Ralvaren has detected some missing or corrupt files." & vbCrLf + _
         "Please close all running programs, and reload the Ralvaren software." & vbCrLf + _
         "If problems still exist, call our technical team at 555-010-0199.", "Error 335", MessageBoxButtons.AbortRetryIgnore, _
         MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly)
@@ -283,7 +283,7 @@ Partial Public Class Form1
 
         ' 255, 128, 0 is orange. The active article button gets orange text on light gray, and
         ' every other article button is reset to black on white.
-        btnWhatRalvaren.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        btnWhatRalvaren.ForeColor = System.Drawing.Color.FromArgb(255, 128, 0)
         btnWhatRalvaren.BackColor = System.Drawing.Color.LightGray
         btnHistory.ForeColor = Color.Black
         btnHistory.BackColor = Color.White
@@ -306,7 +306,6 @@ Partial Public Class Form1
         ' tests this button.
         btnWhatRalvaren.Text = "What Is Ralvaren       >"
 
-        Dim sound As New SoundClass
         Call SoundNIMClickMute()
         ' The texts are compared exactly, spaces included, so any change to a button's text in the
         ' designer stops it from matching here. A trailing ">" marks the article opened last. Only
@@ -374,10 +373,9 @@ Partial Public Class Form1
         ' other button was marked.
         btnWhatAstrolo.Text = "What Is Astrology      >"
 
-        Dim sound As New SoundClass
         Call SoundNIMClickMute()
 
-        btnWhatAstrolo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        btnWhatAstrolo.ForeColor = System.Drawing.Color.FromArgb(255, 128, 0)
         btnWhatAstrolo.BackColor = System.Drawing.Color.LightGray
         btnHistory.ForeColor = Color.Black
         btnHistory.BackColor = Color.White
@@ -450,10 +448,9 @@ Partial Public Class Form1
         ' The History button marks itself before the chain, which skips btnHistory.
         btnHistory.Text = "Ralvaren’s History      >"
 
-        Dim sound As New SoundClass
         Call SoundNIMClickMute()
 
-        btnHistory.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        btnHistory.ForeColor = System.Drawing.Color.FromArgb(255, 128, 0)
         btnHistory.BackColor = System.Drawing.Color.LightGray
         btnWhatRalvaren.ForeColor = Color.Black
         btnWhatRalvaren.BackColor = Color.White

@@ -43,7 +43,7 @@ Partial Public Class Form1
 
         lblZodiac2.Visible = False
 
-        Dim val1, val2, val3, gojo As Integer
+        Dim val1, val2, val3, personalityNum As Integer
         Dim Des8 As Decimal
 
         Dim nresult2, nresult4 As String
@@ -303,7 +303,7 @@ Partial Public Class Form1
 
             btnAllNumbers4.Text = ""
             lbl4.Text = ""
-            gojo = ST.Num2String(ther9)
+            personalityNum = ST.Num2String(ther9)
             If val3 = 11 Then
                 btnAllNumbers4.Text = "Personality:(11)"
                 lbl4.Text = "11"
@@ -314,9 +314,9 @@ Partial Public Class Form1
                 btnAllNumbers4.Text = "Personality:(33)"
                 lbl4.Text = "33"
             Else
-                gojo = ST.Num2String(ther9)
-                btnAllNumbers4.Text = "Personality:(" & gojo & ")"
-                lbl4.Text = gojo
+                personalityNum = ST.Num2String(ther9)
+                btnAllNumbers4.Text = "Personality:(" & personalityNum & ")"
+                lbl4.Text = personalityNum
             End If
 
 
@@ -325,31 +325,31 @@ Partial Public Class Form1
 
             Dim strfile2 As String
 
-            ' The master tests on val3 come before the gojo tests, so a total of exactly 11 loads
-            ' 11.RTF. Any value not handled below loads Data.RTF.
+            ' The master tests on val3 come before the personalityNum tests, so a total of exactly 11
+            ' loads 11.RTF. Any value not handled below loads Data.RTF.
             If val3 = 11 Then
                 strfile2 = path & "\media/Consonants/11.RTF"
             ElseIf val3 = 22 Then
                 strfile2 = path & "\media/Consonants/22.RTF"
             ElseIf val3 = 33 Then
                 strfile2 = path & "\media/Consonants/33.RTF"
-            ElseIf gojo = 1 Then
+            ElseIf personalityNum = 1 Then
                 strfile2 = path & "\media/Consonants/1.RTF"
-            ElseIf gojo = 2 Then
+            ElseIf personalityNum = 2 Then
                 strfile2 = path & "\media/Consonants/2.RTF"
-            ElseIf gojo = 3 Then
+            ElseIf personalityNum = 3 Then
                 strfile2 = path & "\media/Consonants/3.RTF"
-            ElseIf gojo = 4 Then
+            ElseIf personalityNum = 4 Then
                 strfile2 = path & "\media/Consonants/4.RTF"
-            ElseIf gojo = 5 Then
+            ElseIf personalityNum = 5 Then
                 strfile2 = path & "\media/Consonants/5.RTF"
-            ElseIf gojo = 6 Then
+            ElseIf personalityNum = 6 Then
                 strfile2 = path & "\media/Consonants/6.RTF"
-            ElseIf gojo = 7 Then
+            ElseIf personalityNum = 7 Then
                 strfile2 = path & "\media/Consonants/7.RTF"
-            ElseIf gojo = 8 Then
+            ElseIf personalityNum = 8 Then
                 strfile2 = path & "\media/Consonants/8.RTF"
-            ElseIf gojo = 9 Then
+            ElseIf personalityNum = 9 Then
                 strfile2 = path & "\media/Consonants/9.RTF"
             Else
                 strfile2 = path & "\media/Consonants/Data.RTF"
@@ -781,8 +781,8 @@ Partial Public Class Form1
             ' Both are cleared first, so a stale soul value never stays beside a new name.
             btnAllNumbers3.Text = ""
             lbl3.Text = ""
-            Dim ckbull As Integer
-            ckbull = ST.Num2String(Knows4)
+            Dim soulNum As Integer
+            soulNum = ST.Num2String(Knows4)
             If val2 = 11 Then
                 btnAllNumbers3.Text = "Soul:(11)"
                 lbl3.Text = "11"
@@ -793,9 +793,9 @@ Partial Public Class Form1
                 btnAllNumbers3.Text = "Soul:(33)"
                 lbl3.Text = "33"
             Else
-                ckbull = ST.Num2String(Knows4)
-                btnAllNumbers3.Text = "Soul:(" & ckbull & ")"
-                lbl3.Text = ckbull
+                soulNum = ST.Num2String(Knows4)
+                btnAllNumbers3.Text = "Soul:(" & soulNum & ")"
+                lbl3.Text = soulNum
             End If
 
             Dim strfile As String
@@ -805,23 +805,23 @@ Partial Public Class Form1
                 strfile = path & "\media/Vowel/22.RTF"
             ElseIf val2 = 33 Then
                 strfile = path & "\media/Vowel/33.RTF"
-            ElseIf ckbull = 1 Then
+            ElseIf soulNum = 1 Then
                 strfile = path & "\media/Vowel/1.RTF"
-            ElseIf ckbull = 2 Then
+            ElseIf soulNum = 2 Then
                 strfile = path & "\media/Vowel/2.RTF"
-            ElseIf ckbull = 3 Then
+            ElseIf soulNum = 3 Then
                 strfile = path & "\media/Vowel/3.RTF"
-            ElseIf ckbull = 4 Then
+            ElseIf soulNum = 4 Then
                 strfile = path & "\media/Vowel/4.RTF"
-            ElseIf ckbull = 5 Then
+            ElseIf soulNum = 5 Then
                 strfile = path & "\media/Vowel/5.RTF"
-            ElseIf ckbull = 6 Then
+            ElseIf soulNum = 6 Then
                 strfile = path & "\media/Vowel/6.RTF"
-            ElseIf ckbull = 7 Then
+            ElseIf soulNum = 7 Then
                 strfile = path & "\media/Vowel/7.RTF"
-            ElseIf ckbull = 8 Then
+            ElseIf soulNum = 8 Then
                 strfile = path & "\media/Vowel/8.RTF"
-            ElseIf ckbull = 9 Then
+            ElseIf soulNum = 9 Then
                 strfile = path & "\media/Vowel/9.RTF"
             Else
                 strfile = path & "\media/Vowel/Data.RTF"
@@ -974,8 +974,8 @@ Partial Public Class Form1
             Knows5 = Convert.ToInt64(d)
             lbl5.Text = ""
             btnAllNumbers5.Text = ""
-            Dim sandy As Integer
-            sandy = ST.Num2String(Knows5)
+            Dim maturityNum As Integer
+            maturityNum = ST.Num2String(Knows5)
             ' The totals listed after 11 are the ones whose digits add to 11: 29, 38, and so on up
             ' to 92. nuni is a String, so each test converts it to a number before comparing.
             If nuni = 11 Or nuni = 29 Or nuni = 38 Or nuni = 47 Or nuni = 56 Or nuni = 65 Or nuni = 74 Or nuni = 83 Or nuni = 92 Then
@@ -990,38 +990,38 @@ Partial Public Class Form1
                 btnAllNumbers5.Text = "Maturity:(33)"
                 lbl5.Text = "33"
             Else
-                lbl5.Text = CStr(sandy)
-                btnAllNumbers5.Text = "Maturity:(" & sandy & ")"
+                lbl5.Text = CStr(maturityNum)
+                btnAllNumbers5.Text = "Maturity:(" & maturityNum & ")"
 
             End If
 
             Dim strfile4 As String
 
             ' The file choice tests nuni against the same totals as the label above. Any other
-            ' value falls through to sandy.
+            ' value falls through to maturityNum.
             If nuni = 11 Or nuni = 29 Or nuni = 38 Or nuni = 47 Or nuni = 56 Or nuni = 65 Or nuni = 74 Or nuni = 83 Or nuni = 92 Then
                 strfile4 = path & "\media/Maturity/11.RTF"
             ElseIf nuni = 22 Then
                 strfile4 = path & "\media/Maturity/22.RTF"
             ElseIf nuni = 33 Then
                 strfile4 = path & "\media/Maturity/33.RTF"
-            ElseIf sandy = 1 Then
+            ElseIf maturityNum = 1 Then
                 strfile4 = path & "\media/Maturity/1.RTF"
-            ElseIf sandy = 2 Then
+            ElseIf maturityNum = 2 Then
                 strfile4 = path & "\media/Maturity/2.RTF"
-            ElseIf sandy = 3 Then
+            ElseIf maturityNum = 3 Then
                 strfile4 = path & "\media/Maturity/3.RTF"
-            ElseIf sandy = 4 Then
+            ElseIf maturityNum = 4 Then
                 strfile4 = path & "\media/Maturity/4.RTF"
-            ElseIf sandy = 5 Then
+            ElseIf maturityNum = 5 Then
                 strfile4 = path & "\media/Maturity/5.RTF"
-            ElseIf sandy = 6 Then
+            ElseIf maturityNum = 6 Then
                 strfile4 = path & "\media/Maturity/6.RTF"
-            ElseIf sandy = 7 Then
+            ElseIf maturityNum = 7 Then
                 strfile4 = path & "\media/Maturity/7.RTF"
-            ElseIf sandy = 8 Then
+            ElseIf maturityNum = 8 Then
                 strfile4 = path & "\media/Maturity/8.RTF"
-            ElseIf sandy = 9 Then
+            ElseIf maturityNum = 9 Then
                 strfile4 = path & "\media/Maturity/9.RTF"
             Else
                 strfile4 = path & "\media/Maturity/Data.RTF"

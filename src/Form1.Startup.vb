@@ -124,19 +124,16 @@ Partial Public Class Form1
         ' the size of the input file
         Dim lBytesRead As Integer
         ' holds how many bytes were read from the read operation
-        Dim cspRijndael As New DESCryptoServiceProvider
+        Dim cspDES As New DESCryptoServiceProvider
         'create the "encrypter/decrypter" (return val from .CreateDecryptor and 
         'ICryptoTransform are the same object type).
-        Dim sCryptoAction As String
         Select Case Direction
             Case CryptoAction.actionEncrypt
                 'encrypting
-                cryptoFileStream = New CryptoStream(fsOutputFile, cspRijndael.CreateEncryptor(byteDESKey, byteDESIV), CryptoStreamMode.Write)
-                sCryptoAction = "Encryption"
+                cryptoFileStream = New CryptoStream(fsOutputFile, cspDES.CreateEncryptor(byteDESKey, byteDESIV), CryptoStreamMode.Write)
             Case CryptoAction.actionDecrypt
                 'decrypting
-                cryptoFileStream = New CryptoStream(fsOutputFile, cspRijndael.CreateDecryptor(byteDESKey, byteDESIV), CryptoStreamMode.Write)
-                sCryptoAction = "Decryption"
+                cryptoFileStream = New CryptoStream(fsOutputFile, cspDES.CreateDecryptor(byteDESKey, byteDESIV), CryptoStreamMode.Write)
         End Select
         'loop variables for reading the input file 
         'in block sizes specified by bytesBuffer setting
@@ -149,8 +146,7 @@ Partial Public Class Form1
             ' this is the actual encryption step (depending on Direction, it will 
             ' either encrypt or decrypt contents of bytesBuffer)
             cryptoFileStream.Write(bytesBuffer, 0, lBytesRead)
-            lBytesProcessed = lBytesProcessed + CType(lBytesRead, Long)
-            lBytesProcessed.ToString()
+            lBytesProcessed = lBytesProcessed + lBytesRead
         End While
         'clean up; closing the crypto stream throws on a damaged file, and both files are
         'still closed
@@ -306,8 +302,8 @@ Partial Public Class Form1
                 cboYears.SelectedIndex = 120
                 firstlblFullResult()
 
-                Dim Astro_Numerology As String, TwoFish() As Byte
-                Dim ThreeFish() As Byte
+                Dim Astro_Numerology As String, Key() As Byte
+                Dim IV() As Byte
 
                 ' If the help file is missing, Load stops here. The button styling, saved options,
                 ' sound and video below are then skipped.
@@ -318,12 +314,12 @@ Partial Public Class Form1
 
                 Astro_Numerology = path & "\media/Astrological/Numerology.rtf"
                 ' The same eight bytes are used as both the DES key and the IV.
-                TwoFish = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
-                ThreeFish = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
+                Key = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
+                IV = GetKeyByteArray("CONTENT_KEY_PLACEHOLDER")
                 ' The decrypted text goes to a temporary file, which is loaded and then deleted
                 ' straight away.
                 EncryptOrDecryptFile(Astro_Numerology, path & "\media/txtLink1.RTF", _
-                           TwoFish, ThreeFish, CryptoAction.actionDecrypt)
+                           Key, IV, CryptoAction.actionDecrypt)
                 txtLink.LoadFile(path & "\media/txtLink1.RTF")
                 File.Delete(path & "\media/txtLink1.RTF")
 

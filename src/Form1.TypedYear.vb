@@ -375,7 +375,6 @@ Partial Public Class Form1
         TopMost = False
         Dim MyHelp As New Help
         Dim searchString As String
-        MyHelp = New Help
         MyHelp.rtfHelp.LoadFile(path & "\media\Hp\HelpAll.rtf")
         MyHelp.Show()
         searchString = "Save and Open"
@@ -401,7 +400,6 @@ Partial Public Class Form1
 
         Dim MyHelp As New Help
         Dim searchString As String
-        MyHelp = New Help
         MyHelp.rtfHelp.LoadFile(path & "\media\Hp\HelpAll.rtf")
         MyHelp.Show()
         searchString = "Word And Meaning"

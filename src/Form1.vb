@@ -150,8 +150,8 @@ Partial Public Class Form1
     ''' Start is called.
     ''' </summary>
     Public p As New Process
-    Private m As Byte
-    Private mHP As Byte
+    Private ckNameClicks As Byte
+    Private grammerHelpClicks As Byte
     ''' <summary>
     ''' Created outside the components container, so the Dispose override below does not release it.
     ''' </summary>

@@ -148,22 +148,22 @@ Public Class Reg
 
     Private Sub txtInPutReg2_Enter( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInPutReg2.Enter
-        txtInPutReg2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtInPutReg2.BackColor = System.Drawing.Color.FromArgb(255, 224, 192)
     End Sub
 
     Private Sub txtInPutReg3_Enter( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInPutReg3.Enter
-        txtInPutReg3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtInPutReg3.BackColor = System.Drawing.Color.FromArgb(255, 224, 192)
     End Sub
 
     Private Sub txtInPutReg_Click( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInPutReg1.Click
-        txtInPutReg.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtInPutReg.BackColor = System.Drawing.Color.FromArgb(255, 224, 192)
     End Sub
 
     Private Sub txtInPutReg1_Enter( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Enter
-        txtInPutReg1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtInPutReg1.BackColor = System.Drawing.Color.FromArgb(255, 224, 192)
     End Sub
 
     Function IsConnectionAvailable() As Boolean
