@@ -46,25 +46,14 @@ Partial Public Class Form1
     Private arrDaysInMonths() As Integer = {31, 28, 31, 30, 31, 30, _
                                         31, 31, 30, 31, 30, 31}
     Private Const BASEYEAR As Integer = 1800
-    ''' <summary>
-    ''' A field initializer, so this Form2 is built each time a Form1 is constructed, before the
-    ''' constructor body runs.
-    ''' </summary>
     Dim splashScreen As New Form2
     Private everyCount As Integer
     Dim SoundInst As New SoundClass
     Private mousecursor As Boolean = True
     Private parentDir As String
-    ''' <summary>
-    ''' In VB.NET one As clause types every name in the list, so both counters are Integer.
-    ''' </summary>
     Private countFiles, countFolders As Integer
     Private RunTimes As Integer
     Private RunDate As Date
-    ''' <summary>
-    ''' A Byte holds only 0 to 255; storing a larger or negative value in it throws
-    ''' OverflowException. The same limit applies to the other Byte counters below.
-    ''' </summary>
     Private JBoss As Byte = 1
     Private interrupt As Boolean    'This is to make sure that the VersionSettings class does not interrupt the user with an announcement twice
     ' About Data
@@ -98,43 +87,21 @@ Partial Public Class Form1
     'Relationship
     Private mouse_x As Integer
     Private mouse_y As Integer
-    'ChangeHugeIssue
     Private CloseDAta As Byte = 0
     Private intX As Integer
     Private intY As Integer
-    ''' <summary>
-    ''' Shared, so there is one box for the whole program, not one per Form1 instance.
-    ''' </summary>
     Public Shared RTFBox As RichTextBox
 
-    ''' <summary>
-    ''' Both names are String, since the As clause covers the whole list.
-    ''' </summary>
     Private theFile, ThisTrial As String
-    ''' <summary>
-    ''' Long is a 64-bit integer in VB.NET.
-    ''' </summary>
     Private TAakrda As Long
     Private pichold As String
-    ''' <summary>
-    ''' Copies a pixel rectangle from one device context to another; the dwRop code picks how source
-    ''' and destination pixels combine.
-    ''' </summary>
     Private Declare Auto Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, ByVal nXDest As Integer, _
     ByVal nYDest As Integer, ByVal nWidth As Integer, _
     ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, _
     ByVal nXSrc As Integer, ByVal nYSrc As Integer, _
     ByVal dwRop As Integer) As Boolean
-    ''' <summary>
-    ''' The device context returned covers the whole window, title bar and borders included, and
-    ''' Win32 expects it to be handed back with ReleaseDC when done.
-    ''' </summary>
     Private Declare Auto Function GetWindowDC Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
     Private Declare Function ReleaseDC Lib "user32" (ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As Integer
-    ''' <summary>
-    ''' The high bit of the result, a negative Short, means the key is down; the low bit gives the
-    ''' toggle state of keys such as Caps Lock.
-    ''' </summary>
     Private Declare Function GetKeyState Lib "user32" (ByVal nVirtKey As Integer) As Short
 
     ''' <summary>
@@ -145,10 +112,6 @@ Partial Public Class Form1
     Private myFontBold As New Drawing.Font("Microsoft Sans Serif", 12, FontStyle.Bold)
     Private Cusfrm As New Custom
     Private TT1 As New CBalloonToolTip
-    ''' <summary>
-    ''' Building a Process object starts nothing; a program runs only once StartInfo is set and
-    ''' Start is called.
-    ''' </summary>
     Public p As New Process
     Private ckNameClicks As Byte
     Private grammerHelpClicks As Byte
@@ -160,30 +123,18 @@ Partial Public Class Form1
     Private PersonalMsg As Byte = 1
 #End Region
 
-    ''' <summary>
-    ''' Windows Forms, the clipboard, common dialogs and the Shockwave Flash ActiveX control all
-    ''' need a single-threaded apartment; without this attribute they can fail at run time.
-    ''' </summary>
     <STAThread()> _
     Public Shared Sub Main()
-        ' Runs the message loop on this thread and returns only when this form closes, which ends
-        ' the program.
         System.Windows.Forms.Application.Run(New Form1)
     End Sub
 
 #Region " Windows Form Designer generated code "
 
     Public Sub New()
-        ' The base Form must be built before InitializeComponent creates and places the controls,
-        ' and no control exists until that call finishes.
         MyBase.New()
         InitializeComponent()
     End Sub
 
-    ''' <summary>
-    ''' Managed objects are released only when disposing is True; on the finalizer path they may
-    ''' already be gone, so only the base class runs.
-    ''' </summary>
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             If Not (components Is Nothing) Then
@@ -193,10 +144,6 @@ Partial Public Class Form1
         MyBase.Dispose(disposing)
     End Sub
 
-    ''' <summary>
-    ''' Holds the designer-created components that are not controls, such as timers and image lists,
-    ''' so that they are disposed together with the form.
-    ''' </summary>
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents lblClickPic As System.Windows.Forms.Label
@@ -209,9 +156,6 @@ Partial Public Class Form1
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents mnuFont As System.Windows.Forms.MenuItem
     Friend WithEvents mnuprint_Grammer As System.Windows.Forms.ContextMenu
-    ''' <summary>
-    ''' A Windows Forms timer ticks on the UI thread, and only while the message loop is running.
-    ''' </summary>
     Friend WithEvents Timer5 As System.Windows.Forms.Timer
     Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
     Friend WithEvents lblName As System.Windows.Forms.Label
@@ -266,10 +210,6 @@ Partial Public Class Form1
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents btnCustomOption As System.Windows.Forms.Button
-    ''' <summary>
-    ''' Commands need this connection to be open first; closing it hands the link back to the OLE DB
-    ''' pool.
-    ''' </summary>
     Friend WithEvents connUsers As System.Data.OleDb.OleDbConnection
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
     Friend WithEvents lblLoading As System.Windows.Forms.Label

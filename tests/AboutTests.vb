@@ -1,4 +1,4 @@
-''' <summary>Job 9, the About tab; job 10, the help window; job 11, the Lucky Job tab.</summary>
+''' <summary>The About tab, the help window and the Lucky Job tab.</summary>
 Public Class AboutTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>Job 4: the birth number, the date lists and the star sign.</summary>
+''' <summary>The birth number, the date lists and the star sign.</summary>
 Public Class BirthTests
 
     Friend Shared Sub ChooseDate(ByVal Main As Form1, ByVal Month As Integer, ByVal Day As Integer, ByVal Year As Integer)

@@ -1,4 +1,4 @@
-''' <summary>Job 5: the name analysis behind btnCkName, and the checks on the name boxes.</summary>
+''' <summary>The name analysis behind btnCkName, and the checks on the name boxes.</summary>
 Public Class NameTests
 
     ''' <summary>

@@ -1,4 +1,4 @@
-''' <summary>Job 7, saving and opening a person, and job 8, the options.</summary>
+''' <summary>Saving and opening a person, and the options.</summary>
 Public Class PersonTests
 
     ''' <summary>Answers a file dialog of the program with the given name, or the one it offers.</summary>

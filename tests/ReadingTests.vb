@@ -1,4 +1,4 @@
-''' <summary>Job 6, the full reading, and job 15, closing the main window.</summary>
+''' <summary>The full reading, and closing the main window.</summary>
 Public Class ReadingTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>Jobs 1 to 3: the trial counter, the registration gate and the registered start.</summary>
+''' <summary>The trial counter, the registration gate and the registered start.</summary>
 Public Class StartTests
 
     <Fact>

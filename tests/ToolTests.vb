@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 12 to 16: the dictionary, the zodiac details, the font menu, and the tips and guards that
+''' The dictionary, the zodiac details, the font menu, and the tips and guards that
 ''' answer the mouse and the keyboard.
 ''' </summary>
 Public Class ToolTests
